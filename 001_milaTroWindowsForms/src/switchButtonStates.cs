@@ -1,0 +1,11 @@
+namespace milaTro.Windows.Forms
+{
+    /// <summary>
+    /// Die beiden Zustände eines Schalters.
+    /// </summary>
+    public enum switchButtonStates
+    {
+        Off,
+        On
+    }
+}
