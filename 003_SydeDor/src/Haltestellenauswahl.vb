@@ -5,13 +5,13 @@ Imports SydeDor.ELROREX_Drucker
 ''' chosen stop takes that name, and ret returns it; Cancel leaves ret Nothing.
 ''' </summary>
 Public Class Haltestellenauswahl
-    Private name As String
+    Private omsiname As String
     Private ent As Enterprise
     Public ret As Station = Nothing
 
     Public Sub New(ByVal name As String, ByVal ent As Enterprise)
         InitializeComponent()
-        Me.name = name
+        Me.omsiname = name
         Me.ent = ent
         lbl_name.Text = "Welche Haltestelle ist """ & name & """?"
         For Each stat As Station In ent.stations
@@ -22,7 +22,7 @@ Public Class Haltestellenauswahl
     Private Sub cmd_ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_ok.Click
         If lb_stations.SelectedIndex = -1 Then Exit Sub
         ret = ent.stations(lb_stations.SelectedIndex)
-        ret.omsiinternal = name
+        ret.omsiinternal = omsiname
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub

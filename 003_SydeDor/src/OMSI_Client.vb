@@ -7,8 +7,8 @@ Public Class OMSI_Client
     Public Event scheduleChanged(ByVal newstate As Boolean)
 
     Private time As Double = 0
-    Private dayofyear As Integer = 0
-    Private year As Integer = 0
+    Private dayofyear As Integer = 1
+    Private year As Integer = 1
 
     Private stream As NetworkStream
     Private streamw As System.IO.StreamWriter
@@ -74,6 +74,7 @@ Public Class OMSI_Client
                 End If
             Catch
                 RaiseEvent activeChanged(False)
+                client.Close()
             End Try
         End While
     End Sub

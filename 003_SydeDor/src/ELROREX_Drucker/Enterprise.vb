@@ -419,12 +419,11 @@ Public Class Enterprise
                         End If
                     Next
                 ElseIf ttp(x).Contains("[profile]") Then
-                    difference = CDbl(ttp(x + 2).Trim)
+                    difference = Val(ttp(x + 2).Trim)
                 ElseIf ttp(x).Contains("[profile_man_arr_time]") Then
-                    ' Each line gives a stop index into the matched way and its value. The "." is
-                    ' replaced by "," so that CDbl parses under a culture that uses a decimal
-                    ' comma, for example "2.5" → 2,5.
-                    profile.Add((New KeyValuePair(Of Integer, Double)(CInt(ttp(x + 1).Trim), CDbl(ttp(x + 2).Trim.Replace(".", ",")))))
+                    ' Each line gives a stop index into the matched way and its value. Val reads the
+                    ' "." of the file under any culture, for example "2.5" → 2.5.
+                    profile.Add((New KeyValuePair(Of Integer, Double)(CInt(ttp(x + 1).Trim), Val(ttp(x + 2).Trim))))
                 End If
                 x += 1
             Loop Until x >= (ttp.Length - 1)
@@ -470,21 +469,22 @@ Public Class Enterprise
             Do
                 If ttl(x).Contains("[userallowed]") Then
                     userallowed = True
-                ElseIf ttl(x) = "[newtour]" Then
+                ElseIf ttl(x).Trim = "[newtour]" Then
                     ' Example: "Tours.ttl" with "3" on the following line gives the id "Tours-3".
                     Dim dutyid As String = IO.Path.GetFileNameWithoutExtension(ttlstr) & "-" & ttl(x + 1).Trim
                     Dim times As New List(Of Duty)
+                    x += 1
                     Do
-                        If ttl(x) = "[addtrip]" Then
+                        If ttl(x).Trim = "[addtrip]" Then
                             Dim circ As Circulation = getCircByTTPName(ttl(x + 1).Trim)
                             ' The value is minutes after today's midnight. For example, "90.5"
                             ' gives 01:30:30 today.
-                            Dim time As Date = New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0).AddMinutes(CDbl(ttl(x + 3).Trim.Replace(".", ",")))
+                            Dim time As Date = New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0).AddMinutes(Val(ttl(x + 3).Trim))
                             If circ Is Nothing Then
                                 MsgBox("Fehler beim Hinzufügen von Trip bei " & ttlstr & " Zeile " & x)
                             End If
                             times.Add(New Duty(circ, time, Nothing))
-                        ElseIf ttl(x) = "[newtour]" Then
+                        ElseIf ttl(x).Trim = "[newtour]" Then
                             x -= 2
                             Exit Do
                         End If

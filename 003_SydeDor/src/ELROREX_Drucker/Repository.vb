@@ -71,7 +71,7 @@ Partial Public Class Repository
     End Property
     Public Sub New(ByVal url As String)
         My.Computer.FileSystem.CreateDirectory(System.IO.Path.GetTempPath & "\ELROREX Drucker")
-        My.Computer.Network.DownloadFile(url & "/info.fphrepo", System.IO.Path.GetTempPath & "\ELROREX Drucker\info.fphrepo")
+        My.Computer.Network.DownloadFile(url & "/info.fphrepo", System.IO.Path.GetTempPath & "\ELROREX Drucker\info.fphrepo", "", "", False, 100000, True)
         Dim data() As String = My.Computer.FileSystem.ReadAllText(System.IO.Path.GetTempPath & "\ELROREX Drucker\info.fphrepo").Split(vbCrLf)
         refresh(data, url)
     End Sub
@@ -79,19 +79,20 @@ Partial Public Class Repository
     Public Sub New()
         v_changetime = Now
         v_version = getInternalVersion()
+        v_comment = ""
     End Sub
 
     Public Sub add_enterprise(ByVal ent As Enterprise)
-        ent.save(datapath & "\" & ent.shortname)
+        ent.save(System.IO.Path.Combine(v_localpath.Replace(System.IO.Path.GetFileName(v_localpath), ""), ent.shortname & ".ent"))
     End Sub
 
     Public Function load_enterprise(ByVal ent As String) As Enterprise
-        Return New Enterprise(System.IO.Path.Combine(v_localpath.Replace(System.IO.Path.GetFileName(v_localpath), ""), ent.Trim & ".ent"), True)
+        Return New Enterprise(System.IO.Path.Combine(v_localpath.Replace(System.IO.Path.GetFileName(v_localpath), ""), ent.Trim & ".ent"), False)
     End Function
 
     Public Function update() As Boolean
         Try
-            My.Computer.Network.DownloadFile(v_url & "/info.fphrepo", System.IO.Path.GetTempPath & "\ELROREX Drucker\info.fphrepo")
+            My.Computer.Network.DownloadFile(v_url & "/info.fphrepo", System.IO.Path.GetTempPath & "\ELROREX Drucker\info.fphrepo", "", "", False, 100000, True)
             Dim data() As String = My.Computer.FileSystem.ReadAllText(System.IO.Path.GetTempPath & "\ELROREX Drucker\info.fphrepo").Split(vbCrLf)
             If CDbl(data(4)) = v_changetime.Ticks Then
                 Return False 'Keine Änderung
@@ -107,17 +108,17 @@ Partial Public Class Repository
     Public Sub save_local()
         checkLocalFolder()
         If v_localpath = Nothing Then
-            My.Computer.FileSystem.CreateDirectory(datapath & "\Daten\" & name)
-            My.Computer.FileSystem.WriteAllText(datapath & "\Daten\" & name & "\info.fphrepo", name & vbCrLf & comment.Replace(vbCrLf, ";;") & vbCrLf & v_url & vbCrLf & getInternalVersion() & vbCrLf & Now.Ticks & vbCrLf & ListStringToString(enterpriseShortNames, vbCrLf), False)
-            v_localpath = datapath & "\Daten\" & name & "\info.fphrepo"
+            My.Computer.FileSystem.CreateDirectory(System.IO.Path.Combine(datapath, name))
+            v_localpath = System.IO.Path.Combine(datapath, name, "info.fphrepo")
+            My.Computer.FileSystem.WriteAllText(v_localpath, name & vbCrLf & comment.Replace(vbCrLf, ";;") & vbCrLf & v_url & vbCrLf & getInternalVersion() & vbCrLf & Now.Ticks & vbCrLf & ListStringToString(enterpriseShortNames, vbCrLf), False)
         Else
-            My.Computer.FileSystem.WriteAllText(datapath & "\Daten\" & name & "\info.fphrepo", name & vbCrLf & comment.Replace(vbCrLf, ";;") & vbCrLf & v_url & vbCrLf & getInternalVersion() & vbCrLf & Now.Ticks & vbCrLf & ListStringToString(enterpriseShortNames, vbCrLf), False)
+            My.Computer.FileSystem.WriteAllText(v_localpath, name & vbCrLf & comment.Replace(vbCrLf, ";;") & vbCrLf & v_url & vbCrLf & getInternalVersion() & vbCrLf & Now.Ticks & vbCrLf & ListStringToString(enterpriseShortNames, vbCrLf), False)
         End If
     End Sub
 
     Private Sub checkLocalFolder()
-        Dim baseDir As String = System.IO.Path.GetFullPath(datapath & "\Daten\")
-        Dim target As String = System.IO.Path.GetFullPath(datapath & "\Daten\" & name)
+        Dim baseDir As String = System.IO.Path.GetFullPath(datapath & System.IO.Path.DirectorySeparatorChar)
+        Dim target As String = System.IO.Path.GetFullPath(System.IO.Path.Combine(datapath, name))
         If Not target.StartsWith(baseDir, StringComparison.OrdinalIgnoreCase) OrElse target.Length <= baseDir.Length OrElse target.Substring(baseDir.Length).Contains("\") Then
             Throw New System.IO.IOException("Invalid repository name: " & name)
         End If
@@ -126,8 +127,10 @@ Partial Public Class Repository
     Public Sub save_remote(ByVal folder As String)
         My.Computer.FileSystem.WriteAllText(folder & "\info.fphrepo", name & vbCrLf & comment.Replace(vbCrLf, ";;") & vbCrLf & v_url & vbCrLf & getInternalVersion() & vbCrLf & Now.Ticks & vbCrLf & ListStringToString(enterpriseShortNames, vbCrLf), False)
         For Each ent As String In enterpriseShortNames
+            ' A company in the .ent format is one file, copied as it is; a "(Deprecated)" one is its folder, zipped.
+            If Not ent.EndsWith("(Deprecated)") Then My.Computer.FileSystem.CopyFile(System.IO.Path.Combine(v_localpath.Replace(System.IO.Path.GetFileName(v_localpath), ""), ent & ".ent"), System.IO.Path.Combine(folder, ent & ".ent"), True) : Continue For
             Dim zip As New ZipFile
-            For Each file As String In My.Computer.FileSystem.GetFiles(v_localpath.Replace(System.IO.Path.GetFileName(v_localpath), "") & "\" & ent, FileIO.SearchOption.SearchAllSubDirectories, "*")
+            For Each file As String In My.Computer.FileSystem.GetFiles(v_localpath.Replace(System.IO.Path.GetFileName(v_localpath), "") & "\" & ent.Replace("(Deprecated)", ""), FileIO.SearchOption.SearchAllSubDirectories, "*")
                 zip.AddFile(file, "")
             Next
             zip.Save(folder & "\" & ent & ".fphent")

@@ -1,0 +1,34 @@
+Imports System.Configuration
+Imports SydeDor.ELROREX_Drucker
+
+''' <summary>
+''' Version check against an update server that publishes version.txt.
+''' </summary>
+Public Class VersionCheckTests
+    ''' <summary>
+    ''' The SydeDor settings the programs read (My.Settings is Friend to SydeDor).
+    ''' </summary>
+    Private Function settings() As ApplicationSettingsBase
+        Return GetType(Funktionen).Assembly.GetType("SydeDor.My.MySettings").GetProperty("Default").GetValue(Nothing)
+    End Function
+
+    <Fact>
+    Public Sub NewestOnlyWhenServerPublishesNoHigherVersion()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath, IO.Path.GetRandomFileName)
+        IO.Directory.CreateDirectory(folder)
+        Try
+            Assert.True(isNewestVersion())
+            Using web As New HttpFolderServer(folder)
+                settings()("updateserver") = web.url
+                IO.File.WriteAllText(IO.Path.Combine(folder, "version.txt"), (getInternalVersion() + 1) & vbLf)
+                Assert.False(isNewestVersion())
+                IO.File.WriteAllText(IO.Path.Combine(folder, "version.txt"), getInternalVersion() & vbLf)
+                Assert.True(isNewestVersion())
+            End Using
+            settings()("updateserver") = "http://127.0.0.1:" & HttpFolderServer.freePort()
+            Assert.True(isNewestVersion())
+        Finally
+            settings()("updateserver") = ""
+        End Try
+    End Sub
+End Class
