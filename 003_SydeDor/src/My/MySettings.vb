@@ -49,16 +49,13 @@ Namespace My
         ''' The address of the update server that isNewestVersion and update ask. Empty means none:
         ''' the programs then start without asking.
         ''' </summary>
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("")>  _
-        Public Property updateserver() As String
+        Public ReadOnly Property updateserver() As String
             Get
                 Return CType(Me("updateserver"),String)
             End Get
-            Set
-                Me("updateserver") = value
-            End Set
         End Property
     End Class
 End Namespace
