@@ -13,7 +13,7 @@ Public Class Enterprise
         For Each line As String In My.Computer.FileSystem.GetDirectories(SydeDor.ELROREX_Drucker.Funktionen.datapath)
             For Each item As String In My.Computer.FileSystem.GetFiles(line, FileIO.SearchOption.SearchAllSubDirectories, "*.ent")
                 ' Files in deeper subfolders keep their relative path as part of the name.
-                cmb_start.Items.Add(item.Replace(".fphent", "").Replace(line + "\", "").Replace(".ent", "") + "(" + line.Replace(SydeDor.ELROREX_Drucker.Funktionen.datapath, "") + ")")
+                cmb_start.Items.Add(item.Replace(".fphent", "").Replace(line + IO.Path.DirectorySeparatorChar, "").Replace(".ent", "") + "(" + line.Replace(SydeDor.ELROREX_Drucker.Funktionen.datapath, "") + ")")
 
             Next
         Next

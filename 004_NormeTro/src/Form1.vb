@@ -117,6 +117,16 @@ Public Class Form1
         date_manipulated = date_manipulated.AddMonths(Now.Month - 1)
         v_timedif = date_manipulated - Now
     End Sub
+    ''' <summary>
+    ''' Asks for the new clock time as "HH:MM", sets it and gives the offset to the trip view's
+    ''' clock. Cancelling, or text that is no time, leaves the clock as it is.
+    ''' </summary>
+    Public Sub zeit_mod()
+        Dim eingabe As String = InputBox("Neue Uhrzeit (Stunden:Minuten):", "Uhrzeit einstellen", führendenull(time.Hour) & ":" & führendenull(time.Minute))
+        If Not eingabe Like "#*:##" Then Return
+        set_Clock(Val(eingabe.Split(":")(0)), Val(eingabe.Split(":")(1)))
+        mv.gui_rbl.Time1.newmod(v_timedif)
+    End Sub
 
     Private Sub server_ibis() Handles server.ibis
         show_linekurs()

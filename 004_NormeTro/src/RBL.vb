@@ -224,7 +224,7 @@ Public Class RBL
 
     End Sub
     Dim mv As MainView
-    Private Sub Stop_control1_MouseClick(ByRef Stopp As Stop_control) Handles Stop_control8.OnClicked, Stop_control7.OnClicked, Stop_control6.OnClicked, Stop_control5.OnClicked, Stop_control3.OnClicked, Stop_control2.OnClicked, Stop_control1.OnClicked
+    Private Sub Stop_control1_MouseClick(ByRef Stopp As Stop_control) Handles Stop_control8.OnClicked, Stop_control7.OnClicked, Stop_control6.OnClicked, Stop_control5.OnClicked
         Try
             ' The new position is the stop's index in its own way. Errors, such as a blank row
             ' with no station, are swallowed and the position stays as it was.
@@ -242,10 +242,11 @@ Public Class RBL
     End Sub
 
     ''' <summary>
-    ''' The centre row has its own handler. In duty mode its "FOLGEKURS " text opens the follow-on
-    ''' run view on top of the main panel instead of moving the position.
+    ''' The centre row and the rows above it, where load_hsts shows the next trip in duty mode. A
+    ''' "FOLGEKURS " row opens the follow-on run view on top of the main panel instead of moving
+    ''' the position.
     ''' </summary>
-    Private Sub Stop_control4_OnClicked(ByRef Stopp As Stop_control) Handles Stop_control4.OnClicked
+    Private Sub Stop_control4_OnClicked(ByRef Stopp As Stop_control) Handles Stop_control4.OnClicked, Stop_control3.OnClicked, Stop_control2.OnClicked, Stop_control1.OnClicked
         If Me.dutyship Is Nothing Then
             Try
                 actstop = Stopp.station.circulation.way.IndexOf(Stopp.station)

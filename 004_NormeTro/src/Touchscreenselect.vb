@@ -69,7 +69,8 @@ Public Class Touchscreenselect
     End Property
 
     Public Sub refresh_view()
-        Me.txt_selected.Text = selected
+        ' Mono raises TextChanged when Nothing replaces "", before the owner's fields are set.
+        If Me.txt_selected.Text <> selected Then Me.txt_selected.Text = selected
         ' Tag holds the selected index for the neighbour lookups; it is -1 when the selection is
         ' not in the list.
         Me.txt_selected.Tag = p_list.IndexOf(Me.SelectedItem)

@@ -69,6 +69,21 @@ Namespace My
             End Set
         End Property
         
+        ''' <summary>
+        ''' The port on 127.0.0.1 where the link Server listens for the simulator's side.
+        ''' </summary>
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10352")>  _
+        Public Property serverport() As Integer
+            Get
+                Return CType(Me("serverport"),Integer)
+            End Get
+            Set
+                Me("serverport") = value
+            End Set
+        End Property
+        
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("RTV(Hauptrepository)")>  _
