@@ -67,6 +67,7 @@ Partial Class Haltestelle_bearbeiten
         '
         Me.cmd_abort.AutoSize = True
         Me.cmd_abort.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.cmd_abort.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.cmd_abort.Dock = System.Windows.Forms.DockStyle.Fill
         Me.cmd_abort.Location = New System.Drawing.Point(3, 104)
         Me.cmd_abort.Name = "cmd_abort"

@@ -120,6 +120,7 @@ Partial Class Route_bearbeiten
         '
         Me.cmd_abort.AutoSize = True
         Me.cmd_abort.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.cmd_abort.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.cmd_abort.Dock = System.Windows.Forms.DockStyle.Fill
         Me.cmd_abort.Location = New System.Drawing.Point(4, 653)
         Me.cmd_abort.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
