@@ -3,9 +3,10 @@
 ''' </summary>
 Public Module Functions
     ''' <summary>
-    ''' Two-digit text for times and dates, e.g. 7 gives "07"; MainView reads both digits of it.
+    ''' Two-digit text for times and dates, e.g. 7 gives "07" (SydeDor's leadingZero); MainView reads
+    ''' both digits of it.
     ''' </summary>
     Public Function führendenull(ByVal value As Integer) As String
-        Return value.ToString("00")
+        Return SydeDor.ELROREX_Drucker.Funktionen.leadingZero(value)
     End Function
 End Module
