@@ -2,12 +2,10 @@
 ''' The about view: the program's name and version from its assembly.
 ''' </summary>
 Public Class About
-    Dim mv As MainView
 
     Public Sub New(par As MainView)
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
-        mv = par
         lbl_name.Text = My.Application.Info.Title
         lbl_version.Text = "Version " & My.Application.Info.Version.ToString
     End Sub

@@ -98,6 +98,8 @@ Public Class RadioServerTests
             WaitFor(Function() f1.pan_main.Controls.OfType(Of NormeTro.Load_Duty_Line).Any)
             w.WriteLine("/line 5 01")
             WaitFor(Function() f1.pan_main.Controls.OfType(Of NormeTro.continue_duty_line).Any)
+            Dim loaded As NormeTro.continue_duty_line = f1.pan_main.Controls.OfType(Of NormeTro.continue_duty_line).First
+            Assert.Equal({"5", "01"}, {loaded.lbl_line.Text, loaded.lbl_circ.Text})
 
             ' The driver taps the stop after the current one: its position goes back.
             GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f1.mv.gui_rbl.Stop_control3, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})

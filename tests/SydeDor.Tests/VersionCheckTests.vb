@@ -22,6 +22,11 @@ Public Class VersionCheckTests
                 settings()("updateserver") = web.url
                 IO.File.WriteAllText(IO.Path.Combine(folder, "version.txt"), (getInternalVersion() + 1) & vbLf)
                 Assert.False(isNewestVersion())
+                ' Not newest: the program's setup is fetched into the temp folder and started.
+                IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UpdateSetup.exe"), IO.Path.Combine(folder, "test_setup.exe"))
+                IO.File.Delete(IO.Path.Combine(IO.Path.GetTempPath, "test_setup.exe"))
+                update("test")
+                Assert.Equal(IO.File.ReadAllBytes(IO.Path.Combine(folder, "test_setup.exe")), IO.File.ReadAllBytes(IO.Path.Combine(IO.Path.GetTempPath, "test_setup.exe")))
                 IO.File.WriteAllText(IO.Path.Combine(folder, "version.txt"), getInternalVersion() & vbLf)
                 Assert.True(isNewestVersion())
             End Using

@@ -119,7 +119,7 @@ Partial Public Class Repository
     Private Sub checkLocalFolder()
         Dim baseDir As String = System.IO.Path.GetFullPath(datapath & System.IO.Path.DirectorySeparatorChar)
         Dim target As String = System.IO.Path.GetFullPath(System.IO.Path.Combine(datapath, name))
-        If Not target.StartsWith(baseDir, StringComparison.OrdinalIgnoreCase) OrElse target.Length <= baseDir.Length OrElse target.Substring(baseDir.Length).Contains("\") Then
+        If Not target.StartsWith(baseDir, StringComparison.OrdinalIgnoreCase) OrElse target.Length <= baseDir.Length OrElse target.Substring(baseDir.Length).Contains(System.IO.Path.DirectorySeparatorChar) Then
             Throw New System.IO.IOException("Invalid repository name: " & name)
         End If
     End Sub
