@@ -31,12 +31,12 @@ Public Class Haltestelle_bearbeiten
     Private Sub cmd_speichern_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_speichern.Click
         ' Nothing means the dialog was opened to add a new stop.
         If actual_station Is Nothing Then
-            par.enterprise.stations.Add(New ELROREX_Drucker.Station(Me.txt_city.Text, Me.txt_station.Text, Me.cb_is_mainstation.Checked, CInt(Me.nud_paymentarea.Value), par.enterprise))
+            par.enterprise.stations.Add(New ELROREX_Drucker.Station(Me.txt_city.Text, Me.txt_station.Text, Me.cb_is_mainstation.Checked, CInt(Me.nud_paymentarea.Text), par.enterprise))
         Else
             actual_station.city = Me.txt_city.Text
             actual_station.station = Me.txt_station.Text
             actual_station.mainstation = Me.cb_is_mainstation.Checked
-            actual_station.paymentarea = CInt(Me.nud_paymentarea.Value)
+            actual_station.paymentarea = CInt(Me.nud_paymentarea.Text)
         End If
         Me.Close()
     End Sub

@@ -104,18 +104,18 @@ Public Class Route_bearbeiten
             If Not comb_next_drive.Items.Contains(comb_next_drive.Text) Then
                 ' The destination ID is the integer before the first "-", e.g. "12-Hbf" gives 12;
                 ' non-numeric text makes CInt throw.
-                par.enterprise.circulations.Add(New Circulation(txt_line.Text, txt_circ.Text, lv2listlinestation(lv_stops), cb_service_drive.Checked, par.enterprise.getDestinationByID(CInt(comb_destination.Text.Split("-"c)(0))), Nothing, CInt(nud_departure_difference.Value), txt_visibleline.Text, Me.par.enterprise))
+                par.enterprise.circulations.Add(New Circulation(txt_line.Text, txt_circ.Text, lv2listlinestation(lv_stops), cb_service_drive.Checked, par.enterprise.getDestinationByID(CInt(comb_destination.Text.Split("-"c)(0))), Nothing, CInt(nud_departure_difference.Text), txt_visibleline.Text, Me.par.enterprise))
             Else
                 ' "5/3->Hbf" is split at "-" to "5/3", then at "/" to line "5" and run "3"; line
                 ' and run number must contain neither "-" nor "/".
-                par.enterprise.circulations.Add(New Circulation(txt_line.Text, txt_circ.Text, lv2listlinestation(lv_stops), cb_service_drive.Checked, par.enterprise.getDestinationByID(CInt(comb_destination.Text.Split("-"c)(0))), par.enterprise.getCircByLineAndCirc(comb_next_drive.Text.Split("-"c)(0).Split("/"c)(0), comb_next_drive.Text.Split("-"c)(0).Split("/"c)(1)), CInt(nud_departure_difference.Value), txt_visibleline.Text, Me.par.enterprise))
+                par.enterprise.circulations.Add(New Circulation(txt_line.Text, txt_circ.Text, lv2listlinestation(lv_stops), cb_service_drive.Checked, par.enterprise.getDestinationByID(CInt(comb_destination.Text.Split("-"c)(0))), par.enterprise.getCircByLineAndCirc(comb_next_drive.Text.Split("-"c)(0).Split("/"c)(0), comb_next_drive.Text.Split("-"c)(0).Split("/"c)(1)), CInt(nud_departure_difference.Text), txt_visibleline.Text, Me.par.enterprise))
             End If
         Else
             ' In edit mode the passed Circulation is changed in place; no new entry is added to
             ' the list.
             Me.actual_circ.circulation = txt_circ.Text
             Me.actual_circ.visibleline = txt_visibleline.Text
-            Me.actual_circ.departdifference = CInt(nud_departure_difference.Value)
+            Me.actual_circ.departdifference = CInt(nud_departure_difference.Text)
             Me.actual_circ.destination = par.enterprise.getDestinationByID(CInt(comb_destination.Text.Split("-"c)(0)))
             Me.actual_circ.line = txt_line.Text
             If Not comb_next_drive.Items.Contains(comb_next_drive.Text) Then

@@ -61,7 +61,7 @@ Public Class Ziel_bearbeiten
         If actual_destination Is Nothing Then
             ' The code is added as entered, without checking it against codes already in the
             ' list.
-            par.enterprise.destinations.Add(New ELROREX_Drucker.Destination(CInt(nud_targetcode.Value), txt_destination_intern.Text, _
+            par.enterprise.destinations.Add(New ELROREX_Drucker.Destination(CInt(nud_targetcode.Text), txt_destination_intern.Text, _
                                                                         txt_destination_oneline.Text, txt_destination_twoline_top.Text, _
                                                                         txt_destination_twoline_bottom.Text, cb_top_fat.Checked, par.enterprise))
         Else
@@ -70,9 +70,8 @@ Public Class Ziel_bearbeiten
             actual_destination.destination_twoline_bottom = txt_destination_twoline_bottom.Text
             actual_destination.destination_twoline_top = txt_destination_twoline_top.Text
             actual_destination.destination_twoline_top_big = cb_top_fat.Checked
-            ' The control allows no decimals and tops out at 99999, so CInt always gets a
-            ' whole number that fits.
-            actual_destination.targetcode = CInt(nud_targetcode.Value)
+            ' The code is read from the box's text, which holds what was typed.
+            actual_destination.targetcode = CInt(nud_targetcode.Text)
 
         End If
 

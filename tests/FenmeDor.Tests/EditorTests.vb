@@ -92,7 +92,10 @@ Public Class EditorTests
                End Sub
     End Function
 
-    ''' <summary>Fills a dialog of the editor: pairs of control name and value, then presses a button.</summary>
+    ''' <summary>
+    ''' Fills a dialog of the editor: pairs of control name and value, then presses a button. A number
+    ''' box gets its number as typed text.
+    ''' </summary>
     Private Shared Function dialog(ByVal button As String, ByVal ParamArray fields() As Object) As Action(Of Form)
         Return Sub(f)
                    For i As Integer = 0 To fields.Length - 1 Step 2
@@ -101,7 +104,7 @@ Public Class EditorTests
                            ctl.Checked = fields(i + 1)
                        ElseIf TypeOf ctl Is ListBox Then
                            ctl.SelectedItem = fields(i + 1)
-                       ElseIf TypeOf ctl Is NumericUpDown Or TypeOf ctl Is DateTimePicker Then
+                       ElseIf TypeOf ctl Is DateTimePicker Then
                            ctl.Value = fields(i + 1)
                        Else
                            ctl.Text = fields(i + 1)
@@ -316,6 +319,7 @@ Public Class EditorTests
                   c(f, "txt_circ").Text = "02"
                   c(f, "comb_destination").Text = "101-Bahnhof"
                   c(f, "comb_next_drive").Text = "5/01->Bahnhof"
+                  c(f, "nud_departure_difference").Text = "3"
                   Dim stops As ListView = c(f, "lv_stops")
                   For Each row In {({"Bahnhof", 0}), ({"Markt", 4})}
                       c(f, "cmd_add_station").PerformClick()
@@ -332,6 +336,7 @@ Public Class EditorTests
         Assert.Equal({0.0, 4.0}, circ.way.Select(Function(l) l.difference).ToArray)
         Assert.Same(ent().getCircByLineAndCirc("5", "01"), circ.nextCirc)
         Assert.Equal(101, circ.destination.targetcode)
+        Assert.Equal(3, circ.departdifference)
         ' Editing drops the first stop and the following route.
         klick(Sub() doppelklick(lv, "7"),
               Sub(f)
@@ -368,7 +373,7 @@ Public Class EditorTests
         Assert.All(ship.dutys, Sub(d) Assert.Same(ent().getCircByLineAndCirc("5", "01"), d.circ))
         Assert.All(ship.dutys, Sub(d) Assert.Same(ship, d.ds))
         Assert.Equal("5;01;" & New Date(2026, 1, 1, 9, 30, 0).Ticks & "~5;01;" & New Date(2026, 1, 1, 10, 0, 0).Ticks, lv.Items(1).SubItems(1).Text)
-        ' Editing renames the duty and drops its first trip; the list shows it after "Aktualisieren erzwingen".
+        ' Editing renames the duty and drops its first trip; the list shows it at once.
         klick(Sub() doppelklick(lv, "D2"),
               Sub(f)
                   c(f, "txt_id").Text = "D3"
@@ -378,7 +383,7 @@ Public Class EditorTests
               End Sub)
         Assert.Same(ship, ent().getDutyShipByID("D3"))
         Assert.Equal({10}, ship.dutys.Select(Function(d) d.depart.Hour).ToArray)
-        drueck("Button1")
+        Assert.Equal({"D3", "5;01;" & New Date(2026, 1, 1, 10, 0, 0).Ticks}, {lv.Items(1).Text, lv.Items(1).SubItems(1).Text})
         waehle(lv, "D3")
         drueck("cmd_remove_dutyShip")
         Assert.Equal({"D1"}, ent().getDutys.ToArray)
@@ -393,6 +398,7 @@ Public Class EditorTests
         Assert.Equal({"Einzel", "Tag"}, ent().ticketName.ToArray)
         klick(Sub() doppelklick(c(hf, "lv_cost"), "3", "Tag"), eingabe("250"))
         Assert.Equal(250, ent().getTicketCostByTicketNameAndPaymentStep("Tag", 3).cost)
+        Assert.Equal("250", CType(c(hf, "lv_cost"), ListView).Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "3" AndAlso i.SubItems(1).Text = "Tag").SubItems(2).Text)
         zeige(c(hf, "lb_tickets")).SelectedItem = "Tag"
         drueck("cmd_remove_ticket")
         Assert.Equal({"Einzel"}, ent().ticketName.ToArray)

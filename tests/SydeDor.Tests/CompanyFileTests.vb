@@ -32,7 +32,10 @@ Public Class CompanyFileTests
     <Fact>
     Public Sub EntFileReadsBackAsSaved()
         Dim file As String = IO.Path.Combine(tempDir(), "TVB.ent")
-        sample().save(file)
+        Dim src As Enterprise = sample()
+        ' Route 5/02 is followed by route 5/01.
+        src.circulations.Add(New Circulation("5", "02", New List(Of linestation), False, src.getDestinationByID(101), src.circulations(0), 0, "", src))
+        src.save(file)
         Dim ent As New Enterprise(file)
         Assert.Equal("TVB", ent.shortname)
         Assert.Equal("Testverkehrsbetriebe", ent.longname)
@@ -41,6 +44,7 @@ Public Class CompanyFileTests
         Assert.Equal(7.5, circ.way(1).difference)
         Assert.Equal("A", circ.way(0).busstieg)
         Assert.Equal("Bahnhof", circ.destination.destination_intern)
+        Assert.Same(circ, ent.getCircByLineAndCirc("5", "02").nextCirc)
         Assert.True(ent.stations(0).mainstation)
         Assert.Equal(2, ent.getPaymentStepByStartAndStop(1, 2).paymentstep)
         Assert.Equal(250, ent.getTicketCostByTicketNameAndPaymentStep("Einzel", 2).cost)
@@ -75,6 +79,10 @@ Public Class CompanyFileTests
             Assert.Equal("5", ent.getDutyById("D1").dutys(0).circ.line)
             Assert.Equal(2, ent.getPaymentStepByStartAndStop(1, 2).paymentstep)
             Assert.Equal(250, ent.getTicketCostByTicketNameAndPaymentStep("Einzel", 2).cost)
+            ' The shown line is kept when the company is saved and read back.
+            Dim saved As String = IO.Path.Combine(tempDir(), "TVB.ent")
+            ent.save(saved)
+            Assert.Equal("5E", New Enterprise(saved).getCircByLineAndCirc("5", "01").visibleline)
         Next
     End Sub
 

@@ -16,24 +16,28 @@ Public Class VersionCheckTests
     Public Sub NewestOnlyWhenServerPublishesNoHigherVersion()
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath, IO.Path.GetRandomFileName)
         IO.Directory.CreateDirectory(folder)
+        Dim version As Object = settings()("update_version")
         Try
             Assert.True(isNewestVersion())
             Using web As New HttpFolderServer(folder)
                 settings()("updateserver") = web.url
-                IO.File.WriteAllText(IO.Path.Combine(folder, "version.txt"), (getInternalVersion() + 1) & vbLf)
+                ' The programs' version is the setting update_version, not the save format's.
+                settings()("update_version") = "5"
+                IO.File.WriteAllText(IO.Path.Combine(folder, "version.txt"), "6" & vbLf)
                 Assert.False(isNewestVersion())
                 ' Not newest: the program's setup is fetched into the temp folder and started.
                 IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UpdateSetup.exe"), IO.Path.Combine(folder, "test_setup.exe"))
                 IO.File.Delete(IO.Path.Combine(IO.Path.GetTempPath, "test_setup.exe"))
                 update("test")
                 Assert.Equal(IO.File.ReadAllBytes(IO.Path.Combine(folder, "test_setup.exe")), IO.File.ReadAllBytes(IO.Path.Combine(IO.Path.GetTempPath, "test_setup.exe")))
-                IO.File.WriteAllText(IO.Path.Combine(folder, "version.txt"), getInternalVersion() & vbLf)
+                IO.File.WriteAllText(IO.Path.Combine(folder, "version.txt"), "5" & vbLf)
                 Assert.True(isNewestVersion())
             End Using
             settings()("updateserver") = "http://127.0.0.1:" & HttpFolderServer.freePort()
             Assert.True(isNewestVersion())
         Finally
             settings()("updateserver") = ""
+            settings()("update_version") = version
         End Try
     End Sub
 End Class

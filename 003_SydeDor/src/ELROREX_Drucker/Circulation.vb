@@ -7,7 +7,7 @@ Namespace ELROREX_Drucker
 Public Class Circulation
     ''' <summary>
     ''' These hold the following run's line and run number as text until lookForNextCirc resolves
-    ''' them. They are only filled when reading from a file.
+    ''' them.
     ''' </summary>
     Dim nextC As String
     Dim nextL As String
@@ -54,7 +54,7 @@ Public Class Circulation
             nextC = line(6).Trim
 
             Try
-                visibleline = line(8)
+                visibleline = line(8).Trim
             Catch ex As Exception
 
             End Try
@@ -85,8 +85,8 @@ Public Class Circulation
             End Try
             modified = False
 
-            nextL = Nothing
-            nextC = Nothing
+            nextL = line(5).Trim
+            nextC = line(6).Trim
             nextCirc = Nothing
 
             Try

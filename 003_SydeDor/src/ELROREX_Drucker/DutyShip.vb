@@ -108,6 +108,10 @@ Public Class DutyShip
         End Get
         Set(ByVal value As Boolean)
             v_modified = value
+            Try
+                v_enterprise.dutyShipChanged()
+            Catch ex As Exception
+            End Try
         End Set
     End Property
     Property drivedays() As driveday

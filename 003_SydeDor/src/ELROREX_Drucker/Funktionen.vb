@@ -34,13 +34,14 @@ Public Module Funktionen
 
     ''' <summary>
     ''' Asks the update server (My.Settings.updateserver) for the newest version, the number in its
-    ''' file version.txt. Without a server, or when it can't be reached, the programs start as they are.
+    ''' file version.txt, and compares it with the programs' version (My.Settings.update_version).
+    ''' Without a server, or when it can't be reached, the programs start as they are.
     ''' </summary>
     Public Function isNewestVersion() As Boolean
         If My.Settings.updateserver = "" Then Return True
         Try
             Using web As New Net.WebClient
-                Return CInt(web.DownloadString(My.Settings.updateserver & "/version.txt").Trim) <= getInternalVersion()
+                Return CInt(web.DownloadString(My.Settings.updateserver & "/version.txt").Trim) <= CInt(My.Settings.update_version)
             End Using
         Catch
             Return True

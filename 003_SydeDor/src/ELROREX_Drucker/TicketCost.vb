@@ -73,6 +73,10 @@ Public Class TicketCost
         Public Property modified() As Boolean
             Set(ByVal value As Boolean)
                 v_modified = value
+                Try
+                    ent.priceChanged()
+                Catch ex As Exception
+                End Try
             End Set
             Get
                 Return v_modified
