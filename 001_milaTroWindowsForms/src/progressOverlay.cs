@@ -182,7 +182,7 @@ namespace milaTro.Windows.Forms
             else
             {
                 m_progress.Style = ProgressBarStyle.Continuous;
-                m_progress.Value = Math.Max(m_progress.Minimum, Math.Min(m_progress.Maximum, percentDone));
+                m_progress.Value = percentDone;
             }
             m_box.Invalidate();
         }

@@ -49,8 +49,7 @@ Public Class continue_duty_line
             ' Each departure is moved onto today's date, keeping hour and minute; this changes the
             ' shift's own entries.
             _duty.depart = New Date(f1.time.Year, f1.time.Month, f1.time.Day, _duty.depart.Hour, _duty.depart.Minute, 0)
-            ' Finds the first trip that departs now or later today; the clock is read once, as two
-            ' readings differ under Mono's finer clock.
+            ' Finds the first trip that departs now or later today, reading the clock once.
             If _duty.depart >= f1.time Then
                 index = _duty.ds.dutys.IndexOf(_duty)
                 Exit For

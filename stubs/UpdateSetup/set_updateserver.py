@@ -4,8 +4,7 @@ setting updateserver into a program's .exe.config (FenmeDor.exe.config, NormeTro
 
     python3 set_updateserver.py <program>.exe.config http://127.0.0.1:8765
 
-Mono's settings provider reads the values of a userSettings section back empty but takes those of an
-applicationSettings section for the same settings class, so the value goes there. Sections the file
+The value goes into an applicationSettings section for SydeDor.My.MySettings. Sections the file
 already has (the build's binding redirect, NormeTro's own settings) are kept.
 """
 import sys

@@ -5,7 +5,7 @@ Imports SydeDor.ELROREX_Drucker
 ''' <summary>
 ''' The editor's jobs, driven through Hauptform and its dialogs as a user's clicks do. A timer
 ''' answers each modal window in turn (message and input boxes, file and folder dialogs, the
-''' editor's dialogs); one left open after 20 s is closed, so no test hangs.
+''' editor's dialogs); one left open after 20 s is closed and fails the test, so no test hangs.
 ''' </summary>
 Public Class EditorTests
     Implements IDisposable
@@ -39,11 +39,14 @@ Public Class EditorTests
 
     ''' <summary>Runs the click and answers the windows it opens, in order.</summary>
     Private Sub klick(ByVal act As Action, ByVal ParamArray answers() As Action(Of Form))
-        Dim seen As New List(Of Form), n As Integer = 0, start As Date = Now
+        Dim seen As New List(Of Form), n As Integer = 0, start As Date = Now, stuck As Boolean = False
         Using t As New Timer With {.Interval = 50}
             AddHandler t.Tick, Sub()
                                    Dim open As Form() = Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot hf AndAlso f.Visible).ToArray
-                                   If (Now - start).TotalSeconds > 20 Then Array.ForEach(open, Sub(f) f.Close())
+                                   If (Now - start).TotalSeconds > 20 AndAlso open.Any Then
+                                       stuck = True
+                                       Array.ForEach(open, Sub(f) f.Close())
+                                   End If
                                    Dim top As Form = open.LastOrDefault(Function(f) Not seen.Contains(f))
                                    If top Is Nothing Then Return
                                    seen.Add(top)
@@ -53,6 +56,7 @@ Public Class EditorTests
             t.Start()
             act()
         End Using
+        Assert.False(stuck, "A window stayed open.")
         Assert.Equal(answers.Length, n)
     End Sub
 

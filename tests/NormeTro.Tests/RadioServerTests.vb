@@ -1,6 +1,4 @@
-Imports System.Net
 Imports System.Net.Sockets
-Imports System.Reflection
 Imports System.Threading
 Imports SydeDor.ELROREX_Drucker
 
@@ -8,11 +6,6 @@ Imports SydeDor.ELROREX_Drucker
 ''' N7 radio (with the query server stand-in), N8 about view, N9 link Server over loopback.
 ''' </summary>
 Public Class RadioServerTests
-    ''' <summary>A click as the user makes it (labels have no PerformClick).</summary>
-    Private Shared Sub Click(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     Private Shared Sub WaitFor(cond As Func(Of Boolean))
         Dim until As Date = Now.AddSeconds(5)
         Do Until cond() OrElse Now > until
@@ -67,10 +60,7 @@ Public Class RadioServerTests
 
     <Fact>
     Public Sub Server_CommandsOverLoopbackActOnTheDisplay_AndThePositionGoesBack()
-        Dim free As New TcpListener(IPAddress.Loopback, 0)
-        free.Start()
-        NormeTro.My.MySettings.Default.serverport = CType(free.LocalEndpoint, IPEndPoint).Port
-        free.Stop()
+        useFreeServerPort()
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
 
         Dim ent As New SydeDor.ELROREX_Drucker.Enterprise With {.shortname = "RTV"}
@@ -102,7 +92,7 @@ Public Class RadioServerTests
             Assert.Equal({"5", "01"}, {loaded.lbl_line.Text, loaded.lbl_circ.Text})
 
             ' The driver taps the stop after the current one: its position goes back.
-            GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f1.mv.gui_rbl.Stop_control3, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            MouseUp(f1.mv.gui_rbl.Stop_control3, MouseButtons.Left)
             Assert.Equal(1, f1.mv.gui_rbl.actstop)
             Assert.Equal("/position 1", r.ReadLine)
         End Using

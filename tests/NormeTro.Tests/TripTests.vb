@@ -1,6 +1,3 @@
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Reflection
 Imports SydeDor.ELROREX_Drucker
 
 ''' <summary>
@@ -36,25 +33,13 @@ Public Class TripTests
         ent.dutyShips.Add(ds)
         IO.Directory.CreateDirectory(IO.Path.Combine(Funktionen.datapath, folder))
         ent.save(IO.Path.Combine(Funktionen.datapath, folder, "TVB.ent"))
-        ' Each display's link Server listens on a port of its own.
-        Dim free As New TcpListener(IPAddress.Loopback, 0)
-        free.Start()
-        NormeTro.My.MySettings.Default.serverport = CType(free.LocalEndpoint, IPEndPoint).Port
-        free.Stop()
+        useFreeServerPort()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         ' Closing Form1 ends the program, so it is only hidden.
         If f1 IsNot Nothing Then f1.Hide()
         IO.Directory.Delete(IO.Path.Combine(Funktionen.datapath, folder), True)
-    End Sub
-
-    Private Shared Sub Click(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    Private Shared Sub MouseUp(c As Control, button As MouseButtons)
-        GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(button, 1, 5, 5, 0)})
     End Sub
 
     Private Shared Sub Pump(ms As Integer)
@@ -165,6 +150,7 @@ Public Class TripTests
         Assert.Equal("Route 02", cdl.Dutydisplay1.lbl_circ.Text)
         Assert.Equal("11:30", cdl.Dutydisplay1.lbl_depart.Text)
         Assert.Equal("", cdl.Dutydisplay2.lbl_line.Text)
+        Click(cdl.PictureBox1)
         f1.set_Clock(10, 0)
         f1.show_linekurs()
         ldl = Top(Of NormeTro.Load_Duty_Line)()
@@ -183,8 +169,11 @@ Public Class TripTests
         Assert.StartsWith("FOLGEKURS 5/02", rbl.Stop_control1.lbl_stop.Text)
         Assert.Equal("11:30", rbl.Stop_control1.lbl_time.Text)
         ' Tapping the next trip opens the duty's trip list.
+        Assert.Empty(f1.pan_main.Controls.OfType(Of NormeTro.continue_duty_line))
         MouseUp(rbl.Stop_control1, MouseButtons.Left)
-        Assert.Equal("Schicht", Top(Of NormeTro.continue_duty_line)().lbl_type.Text)
+        Dim cdl3 As NormeTro.continue_duty_line = Top(Of NormeTro.continue_duty_line)()
+        Assert.Equal("Schicht", cdl3.lbl_type.Text)
+        Assert.Equal("10:30", cdl3.Dutydisplay1.lbl_depart.Text)
     End Sub
 
     <Fact>

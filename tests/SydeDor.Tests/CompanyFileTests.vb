@@ -23,12 +23,6 @@ Public Class CompanyFileTests
         Return ent
     End Function
 
-    Private Function tempDir() As String
-        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath, IO.Path.GetRandomFileName)
-        IO.Directory.CreateDirectory(dir)
-        Return dir
-    End Function
-
     <Fact>
     Public Sub EntFileReadsBackAsSaved()
         Dim file As String = IO.Path.Combine(tempDir(), "TVB.ent")

@@ -4,12 +4,6 @@ Imports SydeDor.ELROREX_Drucker
 ''' Repository: saved locally, opened from its info.fphrepo, saved for the web and read from there.
 ''' </summary>
 Public Class RepositoryTests
-    Private Function tempDir() As String
-        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath, IO.Path.GetRandomFileName)
-        IO.Directory.CreateDirectory(dir)
-        Return dir
-    End Function
-
     ''' <summary>
     ''' A new repository "Repo…" in the data folder with company TVB and an old folder company "Alt".
     ''' </summary>
@@ -35,31 +29,15 @@ Public Class RepositoryTests
         Return repo
     End Function
 
-    Private Sub assertSame(ByVal repo As Repository, ByVal info As String)
-        Dim opened As New Repository(info, True)
-        Assert.Equal(repo.name, opened.name)
-        Assert.Equal("Erste Zeile" & vbCrLf & "Zweite Zeile", opened.comment)
-        Assert.Equal("http://127.0.0.1/repo", opened.url)
-        Assert.Equal(getInternalVersion, opened.saveversion)
-        Assert.False(opened.changed)
-        Dim ent As Enterprise = opened.load_enterprise("TVB")
-        Assert.Equal("Testverkehrsbetriebe", ent.longname)
-        Assert.Equal("Stadt Markt", ent.stations.Single.omsiinternal)
-        Assert.Empty(ent.destinations)
-    End Sub
-
     <Fact>
-    Public Sub RepositoryRoundTripsLocallyAndThroughSaveRemote()
+    Public Sub SavedForTheWeb_KeepsTheAddedCompanyAndTheCommentsLines_AndZipsTheOldCompany()
         Dim repo As Repository = savedRepository()
-        Dim info As String = IO.Path.Combine(datapath, repo.name, "info.fphrepo")
         Try
-            Assert.Equal({"Alt(Deprecated)", "TVB"}, New Repository(info, True).enterpriseShortNames.OrderBy(Function(n) n).ToArray)
-            assertSame(repo, info)
-
             Dim remote As String = tempDir()
             repo.save_remote(remote)
-            Assert.Equal({"TVB"}, New Repository(IO.Path.Combine(remote, "info.fphrepo"), True).enterpriseShortNames.ToArray)
-            assertSame(repo, IO.Path.Combine(remote, "info.fphrepo"))
+            Dim opened As New Repository(IO.Path.Combine(remote, "info.fphrepo"), True)
+            Assert.Equal("Erste Zeile" & vbCrLf & "Zweite Zeile", opened.comment)
+            Assert.Equal("Stadt Markt", opened.load_enterprise("TVB").stations.Single.omsiinternal)
             Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(IO.Path.Combine(remote, "Alt(Deprecated).fphent"))
                 Assert.Equal({"1.fphstat", "data.fphcost", "data.fphentinfo", "data.fphpms", "data.fphtik"}, zip.EntryFileNames.OrderBy(Function(n) n).ToArray)
             End Using

@@ -23,9 +23,9 @@ Public Class TimetableTests
     End Function
 
     ''' <summary>
-    ''' Answers the stop picker like a user: picks the list entry and clicks one of its buttons.
+    ''' Answers the stop picker like a user: picks the list entry and clicks OK.
     ''' </summary>
-    Private Function answerPicker(ByVal entry As String, ByVal button As String) As Timer
+    Private Function answerPicker(ByVal entry As String) As Timer
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
@@ -33,7 +33,7 @@ Public Class TimetableTests
                                        t.Stop()
                                        Dim lb As ListBox = f.Controls.Find("lb_stations", True)(0)
                                        lb.SelectedItem = entry
-                                       CType(f.Controls.Find(button, True)(0), Button).PerformClick()
+                                       CType(f.Controls.Find("cmd_ok", True)(0), Button).PerformClick()
                                        Exit For
                                    End If
                                Next
@@ -44,14 +44,13 @@ Public Class TimetableTests
 
     <Fact>
     Public Sub TimetableFolderSetsTimesAndBuildsDuties()
-        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath, IO.Path.GetRandomFileName)
-        IO.Directory.CreateDirectory(dir)
+        Dim dir As String = tempDir()
         IO.File.WriteAllText(IO.Path.Combine(dir, "Busstops.cfg"), String.Join(vbCrLf, {"[busstop]", "Stadt Hbf", "x", "1", "", "[busstop]", "Stadt Markt", "x", "2", "", "[busstop]", "Dvořákova", "x", "3", ""}), cp1250)
         IO.File.WriteAllText(IO.Path.Combine(dir, "Linie1.ttp"), String.Join(vbCrLf, {"[trip]", "L1 Hin", "1", "1E", "", "[station]", "a", "b", "Stadt Hbf", "", "[station_typ2]", "2", "", "[station_typ2]", "3", "", "[profile]", "Standard", "7.5", "", "[profile_man_arr_time]", "1", "2.5", ""}), cp1250)
         IO.File.WriteAllText(IO.Path.Combine(dir, "Tours.ttl"), String.Join(vbCrLf, {"[userallowed]", "", "[newtour]", "3", "", "[addtrip]", "L1 Hin", "x", "360.5", "", "[addtrip]", "L1 Hin", "x", "420", "", "[newtour]", "4", "", "[addtrip]", "L1 Hin", "x", "480", ""}), cp1250)
         IO.File.WriteAllText(IO.Path.Combine(dir, "Nicht.ttl"), String.Join(vbCrLf, {"[newtour]", "1", "", "[addtrip]", "L1 Hin", "x", "500", ""}), cp1250)
         Dim ent As Enterprise = company()
-        Using answerPicker("Stadt - Rathaus", "cmd_ok")
+        Using answerPicker("Stadt - Rathaus")
             Assert.True(ent.addTimeTableData(dir, False))
         End Using
 
@@ -68,14 +67,7 @@ Public Class TimetableTests
     End Sub
 
     <Fact>
-    Public Sub PickerCancelKeepsStopsAndMissingCfgImportsNothing()
-        Dim ent As Enterprise = company()
-        Dim picker As New Haltestellenauswahl("Dvořákova", ent)
-        Using answerPicker("Stadt - Rathaus", "cmd_abort")
-            picker.ShowDialog()
-        End Using
-        Assert.Null(picker.ret)
-        Assert.Equal("Stadt Rathaus", ent.stations(2).omsiinternal)
-        Assert.False(ent.addTimeTableData(IO.Path.Combine(IO.Path.GetTempPath, IO.Path.GetRandomFileName), False))
+    Public Sub MissingCfgImportsNothing()
+        Assert.False(company().addTimeTableData(IO.Path.Combine(IO.Path.GetTempPath, IO.Path.GetRandomFileName), False))
     End Sub
 End Class

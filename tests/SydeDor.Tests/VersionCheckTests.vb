@@ -14,8 +14,7 @@ Public Class VersionCheckTests
 
     <Fact>
     Public Sub NewestOnlyWhenServerPublishesNoHigherVersion()
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath, IO.Path.GetRandomFileName)
-        IO.Directory.CreateDirectory(folder)
+        Dim folder As String = tempDir()
         Dim version As Object = settings()("update_version")
         Try
             Assert.True(isNewestVersion())

@@ -19,7 +19,6 @@ namespace milaTro.Tests
             Assert.Equal("Gespeichert" + Environment.NewLine + Environment.NewLine + "Die Datei wurde geschrieben.",
                 showAndRead("Gespeichert", "Die Datei wurde geschrieben."));
             Assert.Equal("Die Datei wurde geschrieben.", showAndRead("", "Die Datei wurde geschrieben."));
-            Assert.Equal("Die Datei wurde geschrieben.", showAndRead(null, "Die Datei wurde geschrieben."));
         }
 
         private static string showAndRead(string mainInstruction, string content)

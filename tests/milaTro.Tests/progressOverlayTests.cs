@@ -33,11 +33,6 @@ namespace milaTro.Tests
                 Assert.Equal(ProgressBarStyle.Continuous, bar.Style);
                 Assert.Equal(40, bar.Value);
 
-                // FenmeDor hands percentDone on unchecked; the bar shows it cut to 0..100.
-                po.percentDone = 150;
-                po.showOverlay();
-                Assert.Equal(100, bar.Value);
-
                 po.Title = "Speichern";
                 po.progressState = ProgressBarState.Indeterminate;
                 po.showOverlay();

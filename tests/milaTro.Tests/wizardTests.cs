@@ -19,9 +19,15 @@ namespace milaTro.Tests
             public override Dictionary<object, object> getData() { return data; }
         }
 
+        // The wizard's buttons, as the user sees them.
+        private static Button button(Wizard wizard, string text)
+        {
+            return wizard.Controls.Cast<Control>().SelectMany(c => c.Controls.OfType<Button>()).Single(b => b.Text == text);
+        }
+
         // M4: Next stays on a page that is not valid; on a valid one the page's data reaches the
         // next page, each change raises pageChanged, Back goes back, and Next on the last page
-        // gathers its data and closes with OK.
+        // ("Fertig stellen") gathers its data and closes with OK.
         [Fact]
         public void next_refusesInvalidPage_handsDataOn_raisesEvent()
         {
@@ -42,26 +48,27 @@ namespace milaTro.Tests
                 Assert.Same(wizard, first.Host);
                 Assert.Same(wizard, second.Host);
                 Assert.Equal(new[] { item1 }, changes);
+                Assert.False(button(wizard, "< Zurück").Enabled);
 
-                wizard.btn_next.PerformClick();
-                Assert.Same(item1, wizard.currentPage);
+                button(wizard, "Weiter >").PerformClick();
                 Assert.Single(changes);
                 Assert.Null(second.given);
+                Assert.Null(second.FindForm());
 
                 first.valid = true;
-                wizard.btn_next.PerformClick();
-                Assert.Same(item2, wizard.currentPage);
-                Assert.Same(second, wizard.pnl_page.Controls.Cast<Control>().Single());
-                Assert.Equal("Ziel", wizard.lbl_title.Text);
+                button(wizard, "Weiter >").PerformClick();
+                Assert.Equal(new[] { item1, item2 }, changes);
+                Assert.Same(wizard, second.FindForm());
+                Assert.Null(first.FindForm());
                 Assert.Equal("5", second.given["linie"]);
-                Assert.Same(item2, changes.Last());
+                Assert.True(button(wizard, "< Zurück").Enabled);
 
-                wizard.btn_back.PerformClick();
-                Assert.Same(item1, wizard.currentPage);
-                Assert.Same(item1, changes.Last());
+                button(wizard, "< Zurück").PerformClick();
+                Assert.Equal(new[] { item1, item2, item1 }, changes);
+                Assert.Same(wizard, first.FindForm());
 
-                wizard.btn_next.PerformClick();
-                wizard.btn_next.PerformClick();
+                button(wizard, "Weiter >").PerformClick();
+                button(wizard, "Fertig stellen").PerformClick();
                 Assert.Equal(DialogResult.OK, wizard.DialogResult);
                 Assert.Equal("Bahnhof", wizard.Data["ziel"]);
                 Assert.Equal("5", wizard.Data["linie"]);

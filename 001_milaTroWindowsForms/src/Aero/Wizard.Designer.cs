@@ -128,11 +128,11 @@ namespace milaTro.Windows.Forms.Aero
 
         #endregion
 
-        internal System.Windows.Forms.Label lbl_title;
-        internal System.Windows.Forms.Panel pnl_page;
-        internal System.Windows.Forms.Panel pnl_buttons;
-        internal System.Windows.Forms.Button btn_back;
-        internal System.Windows.Forms.Button btn_next;
-        internal System.Windows.Forms.Button btn_cancel;
+        private System.Windows.Forms.Label lbl_title;
+        private System.Windows.Forms.Panel pnl_page;
+        private System.Windows.Forms.Panel pnl_buttons;
+        private System.Windows.Forms.Button btn_back;
+        private System.Windows.Forms.Button btn_next;
+        private System.Windows.Forms.Button btn_cancel;
     }
 }

@@ -42,15 +42,6 @@ namespace milaTro.Windows.Forms.Aero
             get { return m_data; }
         }
 
-        /// <summary>
-        /// Der Eintrag der Seite, die gerade angezeigt wird.
-        /// </summary>
-        [Browsable(false)]
-        public wizardPageCollectionItem currentPage
-        {
-            get { return m_index < 0 ? null : m_pages[m_index]; }
-        }
-
         #endregion
 
         #region "Events"

@@ -10,10 +10,6 @@ Namespace My
     Partial Friend NotInheritable Class MySettings
         Inherits Global.System.Configuration.ApplicationSettingsBase
         
-        ''' <summary>
-        ''' The Synchronized wrapper lets the one shared instance be read and written from several
-        ''' threads. Every caller gets this same object.
-        ''' </summary>
         Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()),MySettings)
         
 #Region "Funktion zum automatischen Speichern von My.Settings"
@@ -24,8 +20,6 @@ Namespace My
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
     Private Shared Sub AutoSaveSettings(ByVal sender As Global.System.Object, ByVal e As Global.System.EventArgs)
-        ' Changes are written only if the application's SaveMySettingsOnExit option is on.
-        ' Otherwise they are lost unless Save is called elsewhere.
         If My.Application.SaveMySettingsOnExit Then
             My.Settings.Save()
         End If
@@ -37,9 +31,6 @@ Namespace My
             Get
                 
 #If _MyType = "WindowsForms" Then
-               ' The flag is checked again inside the lock so that two threads reading Default at
-               ' once still attach the Shutdown handler only once. Without that, settings would be
-               ' saved twice on exit.
                If Not addedHandler Then
                     SyncLock addedHandlerLockObject
                         If Not addedHandler Then
@@ -81,8 +72,6 @@ Namespace My
         <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
         Friend ReadOnly Property Settings() As Global.FenmeDor.My.MySettings
             Get
-                ' All My.Settings access goes through Default, so the first read anywhere also
-                ' registers the save-on-exit handler.
                 Return Global.FenmeDor.My.MySettings.Default
             End Get
         End Property

@@ -13,7 +13,7 @@ Partial Public Class Repository
         If local Then v_localpath = path
     End Sub
 
-    Public Sub refresh(ByVal data() As String, ByVal url As String)
+    Private Sub refresh(ByVal data() As String, ByVal url As String)
         v_name = data(0).Trim
         v_comment = data(1).Trim.Replace(";;", vbCrLf)
         v_url = url
