@@ -237,6 +237,7 @@ Public Class Hauptform
         Dim haltestelle As New Haltestelle_bearbeiten(Me)
 
         haltestelle.ShowDialog()
+        enterprise.generatePaymentSteps()
         refresh_data()
     End Sub
 
@@ -264,6 +265,7 @@ Public Class Hauptform
             ' Column 2 is "OMSI Intern". Stations are looked up by that internal name, not by the
             ' city or station shown first.
             enterprise.stations.Remove(enterprise.getStationByInternalName(lv_stations.SelectedItems(0).SubItems(2).Text))
+            enterprise.generatePaymentSteps()
         End If
         refresh_data()
     End Sub

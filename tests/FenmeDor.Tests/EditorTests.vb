@@ -299,7 +299,10 @@ Public Class EditorTests
     Public Sub F07_Stops()
         oeffneBeispiel()
         Dim lv As ListView = c(hf, "lv_stations")
+        ' The fare-step rows that start or end in a zone.
+        Dim schritte = Function(zone As String) CType(c(hf, "lv_paymentsteps"), ListView).Items.Cast(Of ListViewItem).Count(Function(i) i.Text = zone OrElse i.SubItems(1).Text = zone)
         drueck("cmd_add_station", dialog("cmd_speichern", "txt_city", "Dorf", "txt_station", "Kirche", "nud_paymentarea", 3, "cb_is_mainstation", True))
+        Assert.Equal(5, schritte("3"))
         Dim stat As Station = ent().getStationByInternalName("Dorf Kirche")
         Assert.Equal(3, stat.paymentarea)
         Assert.True(stat.mainstation)
@@ -310,6 +313,7 @@ Public Class EditorTests
         drueck("cmd_remove_station")
         Assert.DoesNotContain(stat, ent().stations)
         Assert.Equal(2, lv.Items.Count)
+        Assert.Equal(0, schritte("4"))
     End Sub
 
     <Fact>
