@@ -37,6 +37,7 @@ Public Class Hauptform
                 Try
                     .SubItems.Add(circ.destination.targetcode)
                 Catch
+                    .SubItems.Add("")
                 End Try
                 ' If there is no following route, both cells are still added empty, so the
                 ' departure difference stays under "... Abfahrt".
@@ -174,9 +175,9 @@ Public Class Hauptform
     ''' <param name="sender">Das Steuerelement, das diesen Event ausfürht.</param>
     ''' <param name="e">Die Eventargumente.</param>
     Private Sub txt_longname_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_longname.TextChanged
-        ' Runs on every keystroke and also when enterprise_changed fills the box. It needs a
-        ' loaded company, because enterprise stays Nothing until one is created or loaded.
-        enterprise.longname = txt_longname.Text
+        ' Runs on every keystroke and also when enterprise_changed fills the box. Until a company
+        ' is created or loaded, enterprise is Nothing and the text is not kept.
+        If Not enterprise Is Nothing Then enterprise.longname = txt_longname.Text
     End Sub
 
     ''' <summary>
@@ -185,7 +186,7 @@ Public Class Hauptform
     ''' <param name="sender">Das Steuerelement, das diesen Event ausfürht.</param>
     ''' <param name="e">Die Eventargumente.</param>
     Private Sub txt_shortname_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_shortname.TextChanged
-        enterprise.shortname = txt_shortname.Text
+        If Not enterprise Is Nothing Then enterprise.shortname = txt_shortname.Text
     End Sub
 
     ''' <summary>
@@ -368,7 +369,10 @@ Public Class Hauptform
     ''' <param name="sender">Das Steuerelement, das diesen Event ausfürht.</param>
     ''' <param name="e">Die Eventargumente.</param>
     Private Sub cmd_add_ticket_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd_add_ticket.Click
-        enterprise.ticketName.Add(InputBox("Bitte den Namen der neuen Ticketart eingeben."))
+        Dim name As String = InputBox("Bitte den Namen der neuen Ticketart eingeben.")
+        ' A cancelled InputBox returns "", which adds no ticket.
+        If name = "" Then Exit Sub
+        enterprise.ticketName.Add(name)
         ' Called after every change to the list of ticket names, before the lists are redrawn.
         enterprise.generateTicketCosts()
         refresh_data()
@@ -678,6 +682,8 @@ Public Class Hauptform
                 ' system default. Characters outside that code page would otherwise be misread.
                 enterprise = New ELROREX_Drucker.Enterprise(My.Computer.FileSystem.ReadAllText(.FileName, System.Text.Encoding.GetEncoding(1250)).Split(vbNewLine))
                 po_load.hideOverlay()
+            Else
+                Exit Sub
             End If
         End With
 
@@ -712,6 +718,10 @@ Public Class Hauptform
     ''' <param name="sender">Das Steuerelement, das diesen Event ausfürht.</param>
     ''' <param name="e">Die Eventargumente.</param>
     Private Sub FürLokalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FürLokalToolStripMenuItem.Click
+        If repository Is Nothing Then
+            MsgBox("Bitte zuerst ein Repository laden!")
+            Exit Sub
+        End If
         show_overlay("Speichere Repository lokal", "Speichere Repo")
         repository.save_local()
         po_load.hideOverlay()
@@ -724,6 +734,10 @@ Public Class Hauptform
     ''' <param name="sender">Das Steuerelement, das diesen Event ausfürht.</param>
     ''' <param name="e">Die Eventargumente.</param>
     Private Sub FürInternetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FürInternetToolStripMenuItem.Click
+        If repository Is Nothing Then
+            MsgBox("Bitte zuerst ein Repository laden!")
+            Exit Sub
+        End If
         With New FolderBrowserDialog
             ' save_remote writes into the chosen folder, which the prompt asks to be empty.
             .Description = "Bitte einen leeren Ordner auswählen, in den die hochzuladenden Daten gespeichert werden sollen."
@@ -766,7 +780,7 @@ Public Class Hauptform
 
         Try
             ' With no repository loaded, repository is Nothing and this property access throws.
-            ' The empty Catch turns that into "nothing to save".
+            ' The last Catch turns that into "nothing to save".
             If repository.changed Then
                 If MsgBox("Das aktuelle Repository wurde verändert. Möchten Sie es speichern?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     FürLokalToolStripMenuItem.PerformClick()
@@ -774,6 +788,11 @@ Public Class Hauptform
 
                 End If
             End If
+        Catch ex As Exception When Not repository Is Nothing
+            ' The asked-for save failed: the repository stays open and is not replaced.
+            po_load.hideOverlay()
+            MsgBox("Repository konnte nicht gespeichert werden: " & ex.Message)
+            Exit Sub
         Catch
             'Nurdasnotigste abfangen ;-)
         End Try
@@ -828,9 +847,9 @@ Public Class Hauptform
     ''' <param name="sender">Das Steuerelement, das diesen Event ausfürht.</param>
     ''' <param name="e">Die Eventargumente.</param>
     Private Sub txt_repositoryname_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_repositoryname.TextChanged
-        ' Like the two handlers below, this one needs a repository object. It also fires when a
-        ' loaded repository fills the box.
-        repository.name = txt_repositoryname.Text
+        ' Like the two handlers below, this one keeps the text only once a repository is created
+        ' or loaded. It also fires when a loaded repository fills the box.
+        If Not repository Is Nothing Then repository.name = txt_repositoryname.Text
     End Sub
 
     ''' <summary>
@@ -839,7 +858,7 @@ Public Class Hauptform
     ''' <param name="sender">Das Steuerelement, das diesen Event ausfürht.</param>
     ''' <param name="e">Die Eventargumente.</param>
     Private Sub txt_refresh_url_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_refresh_url.TextChanged
-        repository.url = txt_refresh_url.Text
+        If Not repository Is Nothing Then repository.url = txt_refresh_url.Text
     End Sub
 
     ''' <summary>
@@ -848,7 +867,7 @@ Public Class Hauptform
     ''' <param name="sender">Das Steuerelement, das diesen Event ausfürht.</param>
     ''' <param name="e">Die Eventargumente.</param>
     Private Sub txt_repository_beschreibung_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_repository_beschreibung.TextChanged
-        repository.comment = txt_repository_beschreibung.Text
+        If Not repository Is Nothing Then repository.comment = txt_repository_beschreibung.Text
     End Sub
 
     ''' <summary>
@@ -920,7 +939,7 @@ Public Class Hauptform
             ' Adds the data folder as a shortcut in the dialog's sidebar.
             .CustomPlaces.Add(ELROREX_Drucker.Funktionen.datapath)
 
-            .ShowDialog()
+            If .ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
             show_overlay("Speichere Unternehmen", "Speichere Unternehmen")
             enterprise.save(.FileName)
 

@@ -3,6 +3,8 @@ Imports SydeDor.ELROREX_Drucker
 Public Class Route_bearbeiten
     Dim actual_circ As Circulation
     Dim par As Hauptform
+    ' Set while a selected row fills the editor fields, which then write nothing back.
+    Dim filling As Boolean = False
     Public Sub New(ByVal circulation_to_modify As Circulation, ByVal parent As Hauptform)
 
         ' Dieser Aufruf ist für den Designer erforderlich.
@@ -165,6 +167,7 @@ Public Class Route_bearbeiten
             cmb_stations.BackColor = Color.Red
         End If
 
+        If filling Then Exit Sub
         ' Write-back happens only when both city and stop are known entries, so typing never
         ' stores an unknown name.
         If cmb_city.Items.Contains(cmb_city.Text) And cmb_stations.Items.Contains(cmb_stations.Text) Then
@@ -182,6 +185,7 @@ Public Class Route_bearbeiten
     Private Sub lv_stops_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lv_stops.SelectedIndexChanged
         If lv_stops.SelectedItems.Count > 0 Then
             GroupBox1.Text = "Haltestelle bearbeiten"
+            filling = True
             ' City is set before the stop so that its TextChanged reloads cmb_stations before the
             ' stop text is set and checked.
             cmb_city.Text = lv_stops.SelectedItems(0).SubItems(0).Text
@@ -190,6 +194,7 @@ Public Class Route_bearbeiten
             ' within the control's range.
             nud_time_distance.Value = CDec(lv_stops.SelectedItems(0).SubItems(2).Text)
             txt_busstieg.Text = lv_stops.SelectedItems(0).SubItems(3).Text
+            filling = False
         End If
     End Sub
 
@@ -217,7 +222,8 @@ Public Class Route_bearbeiten
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim old_index As Integer
         Dim actual_listviewitem As ListViewItem
-        For Each actual_listviewitem In lv_stops.SelectedItems
+        ' From the lowest selected row up, so adjacent selected rows move down together.
+        For Each actual_listviewitem In lv_stops.SelectedItems.Cast(Of ListViewItem).Reverse()
             old_index = lv_stops.Items.IndexOf(actual_listviewitem)
             ' The last row stays in place; it cannot move down.
             If old_index >= 0 AndAlso old_index < lv_stops.Items.Count - 1 Then

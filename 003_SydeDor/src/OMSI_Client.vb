@@ -28,6 +28,8 @@ Public Class OMSI_Client
                 streamw.WriteLine(nick)
                 streamw.Flush()
 
+                ' A background thread: the listener does not keep the program running once it ends.
+                t.IsBackground = True
                 t.Start()
             Else
                 RaiseEvent activeChanged(False)

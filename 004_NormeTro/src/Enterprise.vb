@@ -35,5 +35,6 @@ Public Class Enterprise
 
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
         Me.Parent.Controls.Remove(Me)
+        Me.Dispose()
     End Sub
 End Class

@@ -54,7 +54,9 @@ Public Class Form1
                 ' Must come before the stream is created, which reads radiourl from this field.
                 v_radiourl = Serveraccess.getURLByRadio(value)
                 stream = BASS_StreamCreateURL(radiourl, 0, BASSFlag.BASS_STREAM_AUTOFREE, Nothing, IntPtr.Zero)
-                BASS_StreamCreateURL(radiourl, 0, BASSFlag.BASS_STREAM_BLOCK, Nothing, Nothing)
+                ' This second, blocking stream is not played; it is freed at once, so no
+                ' connection stays open.
+                BASS_StreamFree(BASS_StreamCreateURL(radiourl, 0, BASSFlag.BASS_STREAM_BLOCK, Nothing, Nothing))
                 BASS_ChannelPlay(stream, False)
             End If
         End Set

@@ -18,11 +18,11 @@ Public Class RBL
             End If
 
 
+            ' Clearing dutyship also clears actduty and hides the duty labels, which leaves duty
+            ' mode before the rows are drawn.
+            Me.dutyship = Nothing
             ' Setting actstop redraws the stop rows through load_hsts.
             Me.actstop = 0
-            ' Clearing dutyship also clears actduty and hides the duty labels, which leaves duty
-            ' mode.
-            Me.dutyship = Nothing
 
             If Not mv.f1.server Is Nothing Then mv.f1.server.actlinecirc = v_linecirc
         End Set

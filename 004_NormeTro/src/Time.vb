@@ -15,8 +15,9 @@ Public Class Time
         lbl_day.Text = leadingZero(current.Day) & "." & leadingZero(current.Month) & "." & current.Year
         lbl_day_of_week.Text = getDayOfWeekString(current.DayOfWeek)
         ' Weeks start on Monday, and week 1 is the first week with at least four days in the new
-        ' year.
-        lbl_week.Text = "KW " & DatePart(DateInterval.WeekOfYear, current, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays)
+        ' year. Monday to Wednesday count with the Thursday of their week, which the framework's
+        ' calculation gets right at the turn of the year.
+        lbl_week.Text = "KW " & DatePart(DateInterval.WeekOfYear, If(current.DayOfWeek >= DayOfWeek.Monday And current.DayOfWeek <= DayOfWeek.Wednesday, current.AddDays(3), current), FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays)
     End Sub
 
     Public Sub newmod(ts As TimeSpan)

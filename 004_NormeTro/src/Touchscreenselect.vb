@@ -105,7 +105,8 @@ Public Class Touchscreenselect
 
     Private Sub lbl_opt_Click(sender As System.Object, e As System.EventArgs) Handles lbl_opt_min_1.Click, lbl_opt_min_2.Click, lbl_opt_plus_1.Click, lbl_opt_plus_2.Click
         Dim ctl As Label = sender
-        selected = ctl.Text
+        ' A blank label (past a list end) is no entry, so the selection stays.
+        SelectedItem = ctl.Text
         refresh_view()
     End Sub
     Private Sub txt_selected_Click(sender As System.Object, e As System.EventArgs) Handles txt_selected.Click
@@ -141,10 +142,10 @@ Public Class Touchscreenselect
             Select Case e.Delta
                 ' A negative delta moves to the next entry, any other to the previous one.
                 Case Is <= -1
-                    selected = lbl_opt_plus_1.Text
+                    SelectedItem = lbl_opt_plus_1.Text
                     refresh_view()
                 Case Is >= -1
-                    selected = lbl_opt_min_1.Text
+                    SelectedItem = lbl_opt_min_1.Text
                     refresh_view()
             End Select
         End If

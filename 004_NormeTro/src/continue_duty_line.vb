@@ -67,6 +67,8 @@ Public Class continue_duty_line
         ' that display empty.
         Try
             Dutydisplay1.refreshWithDuty(duty.dutys(index))
+            ' As in the line view, the first trip shown starts selected.
+            Dutydisplay1.isSelected = True
         Catch
             Dutydisplay1.clear()
         End Try

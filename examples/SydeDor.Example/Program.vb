@@ -2,7 +2,7 @@ Imports SydeDor.ELROREX_Drucker
 
 ''' <summary>
 ''' Beispiel: lädt ein Unternehmen (.ent), gibt seine Linien und Routen aus und verbindet einen
-''' OMSI_Client mit dem Simulator, dessen Ereignisse es ausgibt, bis die Verbindung endet.
+''' OMSI_Client mit dem Simulator, dessen Ereignisse es ausgibt, bis Enter das Beispiel beendet.
 ''' Aufruf: SydeDor.Example.exe Unternehmen.ent Host Port
 ''' </summary>
 Module Program
@@ -20,11 +20,12 @@ Module Program
             Next
         Next
 
-        Console.WriteLine("Verbinde mit " & args(1) & ":" & args(2) & " (Ende, wenn der Simulator die Verbindung schließt)")
+        Console.WriteLine("Verbinde mit " & args(1) & ":" & args(2) & " (Enter beendet das Beispiel)")
         Dim client As New OMSI_Client(args(1), CInt(args(2)))
         AddHandler client.activeChanged, Sub(state) Console.WriteLine("activeChanged: " & state)
         AddHandler client.pauseChanged, Sub(state) Console.WriteLine("pauseChanged: " & state)
         AddHandler client.timeChanged, Sub(time) Console.WriteLine("timeChanged: " & time.ToString("dd.MM.yyyy HH:mm:ss"))
         AddHandler client.scheduleChanged, Sub(state) Console.WriteLine("scheduleChanged: " & state)
+        Console.ReadLine()
     End Sub
 End Module

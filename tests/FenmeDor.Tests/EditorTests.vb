@@ -345,9 +345,11 @@ Public Class EditorTests
         Assert.Same(ent().getCircByLineAndCirc("5", "01"), circ.nextCirc)
         Assert.Equal(101, circ.destination.targetcode)
         Assert.Equal(3, circ.departdifference)
-        ' Editing drops the first stop and the following route.
+        ' Editing drops the first stop and the following route; looking at a stop changes nothing.
         klick(Sub() doppelklick(lv, "7"),
               Sub(f)
+                  CType(c(f, "lv_stops"), ListView).Items(1).Selected = True
+                  CType(c(f, "lv_stops"), ListView).Items(1).Selected = False
                   CType(c(f, "lv_stops"), ListView).Items(0).Selected = True
                   c(f, "cmd_remove_station").PerformClick()
                   c(f, "comb_next_drive").Text = ""
@@ -355,6 +357,7 @@ Public Class EditorTests
                   c(f, "cmd_speichern").PerformClick()
               End Sub)
         Assert.Equal({"Stadt Markt"}, circ.way.Select(Function(l) l.station.omsiinternal).ToArray)
+        Assert.Equal({4.0}, circ.way.Select(Function(l) l.difference).ToArray)
         Assert.Null(circ.nextCirc)
         Assert.Equal("7E", circ.visibleline)
         waehle(lv, "7")
@@ -497,6 +500,12 @@ Public Class EditorTests
 
     <Fact>
     Public Sub GuardsAskForWhatIsMissing()
+        ' Names typed before a company or repository exists, and a cancelled depot file, change nothing.
+        c(hf, "txt_longname").Text = "Neue Verkehrsbetriebe"
+        c(hf, "txt_repositoryname").Text = "Haupt"
+        drueck("AusHofDateiToolStripMenuItem1", Sub(f) f.Close())
+        Assert.Null(ent())
+        drueck("FürLokalToolStripMenuItem", ok)
         drueck("TTPDatenToolStripMenuItem", ok)
         drueck("AusRepositoryToolStripMenuItem", ok)
         drueck("OhneVorlageToolStripMenuItem")
@@ -505,6 +514,8 @@ Public Class EditorTests
         drueck("SpeichernToolStripMenuItem", ok)
         c(hf, "txt_shortname").Text = "NVB"
         drueck("ImRepositoryToolStripMenuItem", ok)
+        ' A cancelled save dialog saves nothing.
+        drueck("SpeichernToolStripMenuItem", Sub(f) f.Close())
         ' A file of another type is refused: the company stays and the overlay goes.
         IO.File.WriteAllText(pfad("x.txt"), "")
         laden(pfad("x.txt"))

@@ -15,6 +15,10 @@ Module Helpers
         GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(button, 1, 5, 5, 0)})
     End Sub
 
+    Sub MouseWheel(c As Control, delta As Integer)
+        GetType(Control).GetMethod("OnMouseWheel", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.None, 0, 5, 5, delta)})
+    End Sub
+
     ''' <summary>Each display's link Server listens on a free port of its own.</summary>
     Sub useFreeServerPort()
         Dim free As New TcpListener(IPAddress.Loopback, 0)

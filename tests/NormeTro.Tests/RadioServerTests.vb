@@ -1,4 +1,5 @@
 Imports System.Net.Sockets
+Imports System.Text.RegularExpressions
 Imports System.Threading
 Imports SydeDor.ELROREX_Drucker
 
@@ -37,6 +38,8 @@ Public Class RadioServerTests
             Click(r.cmd_stop)
             Assert.Contains("stopped (http://streams.example.org/radioeins.mp3)", out.ToString)
             Assert.Equal("Radio aus", r.lbl_state.Text)
+            ' Every stream made for the station is freed again.
+            Assert.Equal(Regex.Matches(out.ToString, "created for").Count, Regex.Matches(out.ToString, "freed").Count)
             ' A station the server does not know plays nothing.
             r.txt_radio.Text = "Unbekannt"
             Click(r.cmd_start)

@@ -31,6 +31,7 @@ Public Class TripTests
         ds.dutys.Add(New Duty(ent.circulations(0), New Date(2026, 1, 1, 10, 30, 0), ds))
         ds.dutys.Add(New Duty(ent.circulations(1), New Date(2026, 1, 1, 11, 30, 0), ds))
         ent.dutyShips.Add(ds)
+        ent.dutyShips.Add(New DutyShip("D0", New List(Of Duty), ent))
         IO.Directory.CreateDirectory(IO.Path.Combine(Funktionen.datapath, folder))
         ent.save(IO.Path.Combine(Funktionen.datapath, folder, "TVB.ent"))
         useFreeServerPort()
@@ -90,7 +91,7 @@ Public Class TripTests
         Assert.Equal("Testverkehrsbetriebe", f1.enterprise.longname)
         Assert.NotNull(f1.server)
         Assert.Equal({"5", "999"}, ldl.cmb_line.Items.ToArray)
-        Assert.Equal({"D1"}, ldl.cmb_dutyship.Items.ToArray)
+        Assert.Equal({"D1", "D0"}, ldl.cmb_dutyship.Items.ToArray)
         ' Text that is no listed company keeps the picker and asks again.
         f1.show_ent()
         Dim picker As NormeTro.Enterprise = Top(Of NormeTro.Enterprise)()
@@ -150,7 +151,10 @@ Public Class TripTests
         Assert.Equal("Route 02", cdl.Dutydisplay1.lbl_circ.Text)
         Assert.Equal("11:30", cdl.Dutydisplay1.lbl_depart.Text)
         Assert.Equal("", cdl.Dutydisplay2.lbl_line.Text)
-        Click(cdl.PictureBox1)
+        ' Confirmed without a tap, the first trip shown is taken.
+        Click(cdl.PictureBox3)
+        Assert.Equal("D1", f1.mv.gui_rbl.lbl_duty.Text)
+        Assert.Equal("11:30", f1.mv.gui_rbl.Stop_control4.lbl_time.Text)
         f1.set_Clock(10, 0)
         f1.show_linekurs()
         ldl = Top(Of NormeTro.Load_Duty_Line)()
@@ -159,7 +163,7 @@ Public Class TripTests
         Dim cdl2 As NormeTro.continue_duty_line = Top(Of NormeTro.continue_duty_line)()
         Assert.Equal("10:30", cdl2.Dutydisplay1.lbl_depart.Text)
         Assert.Equal("11:30", cdl2.Dutydisplay2.lbl_depart.Text)
-        ' No trip is taken until the driver taps one.
+        Click(cdl2.Dutydisplay2.lbl_line)
         Click(cdl2.Dutydisplay1.lbl_line)
         Click(cdl2.PictureBox3)
         Dim rbl As NormeTro.RBL = f1.mv.gui_rbl
@@ -174,6 +178,22 @@ Public Class TripTests
         Dim cdl3 As NormeTro.continue_duty_line = Top(Of NormeTro.continue_duty_line)()
         Assert.Equal("Schicht", cdl3.lbl_type.Text)
         Assert.Equal("10:30", cdl3.Dutydisplay1.lbl_depart.Text)
+        Click(cdl3.PictureBox1)
+        Assert.Empty(f1.pan_main.Controls.OfType(Of NormeTro.continue_duty_line))
+    End Sub
+
+    <Fact>
+    Public Sub DutyWithoutTrips_ThePauseRouteLeavesDutyMode()
+        Dim ldl As NormeTro.Load_Duty_Line = Start()
+        ldl.cmb_dutyship.Text = "D0"
+        Click(ldl.cmd_load)
+        Dim cdl As NormeTro.continue_duty_line = Top(Of NormeTro.continue_duty_line)()
+        Assert.Equal("", cdl.Dutydisplay1.lbl_line.Text)
+        Click(cdl.PictureBox3)
+        Click(f1.mv.Panel1)
+        Click(f1.mv.PictureBox5)
+        Assert.Equal("98", f1.mv.gui_rbl.linecirc.circulation)
+        Assert.False(f1.mv.gui_rbl.lbl_duty.Visible)
     End Sub
 
     <Fact>
@@ -202,6 +222,12 @@ Public Class TripTests
         ldl.cmb_circ.Text = "01"
         Click(ldl.cmd_load)
         Dim cdl As NormeTro.continue_duty_line = Top(Of NormeTro.continue_duty_line)()
+        ' Past the last hour the neighbour label is blank: tapping it or turning the wheel keeps 23.
+        cdl.select_hour.Text = "23"
+        Click(cdl.select_hour.lbl_opt_plus_1)
+        MouseWheel(cdl.select_hour, -120)
+        Assert.Equal("23", cdl.select_hour.Text)
+        Assert.Equal(23, cdl.select_hour.SelectedIndex)
         cdl.select_hour.Text = "05"
         cdl.select_minite.Text = "10"
         Click(cdl.PictureBox3)

@@ -27,8 +27,10 @@ Public Class CompanyFileTests
     Public Sub EntFileReadsBackAsSaved()
         Dim file As String = IO.Path.Combine(tempDir(), "TVB.ent")
         Dim src As Enterprise = sample()
-        ' Route 5/02 is followed by route 5/01.
+        ' Route 5/02 is followed by route 5/01; duty D2 has no trips yet; a price has a fraction.
         src.circulations.Add(New Circulation("5", "02", New List(Of linestation), False, src.getDestinationByID(101), src.circulations(0), 0, "", src))
+        src.dutyShips.Add(New DutyShip("D2", New List(Of Duty), src))
+        src.getTicketCostByTicketNameAndPaymentStep("Tag", 2).cost = 320.5
         src.save(file)
         Dim ent As New Enterprise(file)
         Assert.Equal("TVB", ent.shortname)
@@ -42,7 +44,11 @@ Public Class CompanyFileTests
         Assert.True(ent.stations(0).mainstation)
         Assert.Equal(2, ent.getPaymentStepByStartAndStop(1, 2).paymentstep)
         Assert.Equal(250, ent.getTicketCostByTicketNameAndPaymentStep("Einzel", 2).cost)
+        Assert.Equal(320.5, ent.getTicketCostByTicketNameAndPaymentStep("Tag", 2).cost)
         Assert.Equal(New Date(2026, 1, 1, 8, 0, 0), ent.getDutyById("D1").dutys(0).depart)
+        Assert.Empty(ent.getDutyById("D2").dutys)
+        ' A run read from its own text without a company keeps its shown line.
+        Assert.Equal("5E", New Circulation(circ.ToString, circ.destination, ent.stations).visibleline)
         Dim again As String = IO.Path.Combine(tempDir(), "TVB.ent")
         ent.save(again)
         Assert.Equal(IO.File.ReadAllText(file), IO.File.ReadAllText(again))
@@ -51,6 +57,7 @@ Public Class CompanyFileTests
     <Fact>
     Public Sub FolderAndZippedCompaniesLoad()
         Dim src As Enterprise = sample()
+        src.circulations(0).ttpName.Add("L5 Hin")
         Dim dir As String = tempDir()
         IO.File.WriteAllText(IO.Path.Combine(dir, "1.fphstat"), src.stations(0).ToString)
         IO.File.WriteAllText(IO.Path.Combine(dir, "2.fphstat"), src.stations(1).ToString)
@@ -70,6 +77,7 @@ Public Class CompanyFileTests
             Assert.Equal("TVB", ent.shortname)
             Assert.Equal(2, ent.stations.Count)
             Assert.Equal(2, ent.getCircByLineAndCirc("5", "01").way.Count)
+            Assert.Equal({"L5 Hin"}, ent.getCircByLineAndCirc("5", "01").ttpName.ToArray)
             Assert.Equal("5", ent.getDutyById("D1").dutys(0).circ.line)
             Assert.Equal(2, ent.getPaymentStepByStartAndStop(1, 2).paymentstep)
             Assert.Equal(250, ent.getTicketCostByTicketNameAndPaymentStep("Einzel", 2).cost)

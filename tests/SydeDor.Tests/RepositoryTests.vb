@@ -32,7 +32,12 @@ Public Class RepositoryTests
     <Fact>
     Public Sub SavedForTheWeb_KeepsTheAddedCompanyAndTheCommentsLines_AndZipsTheOldCompany()
         Dim repo As Repository = savedRepository()
+        Dim folder As String = IO.Path.Combine(datapath, repo.name)
         Try
+            ' Renamed, it is saved again in its own folder.
+            repo.name &= "Neu"
+            repo.save_local()
+            Assert.Equal(repo.name, New Repository(IO.Path.Combine(folder, "info.fphrepo"), True).name)
             Dim remote As String = tempDir()
             repo.save_remote(remote)
             Dim opened As New Repository(IO.Path.Combine(remote, "info.fphrepo"), True)
@@ -42,7 +47,7 @@ Public Class RepositoryTests
                 Assert.Equal({"1.fphstat", "data.fphcost", "data.fphentinfo", "data.fphpms", "data.fphtik"}, zip.EntryFileNames.OrderBy(Function(n) n).ToArray)
             End Using
         Finally
-            IO.Directory.Delete(IO.Path.Combine(datapath, repo.name), True)
+            IO.Directory.Delete(folder, True)
         End Try
     End Sub
 

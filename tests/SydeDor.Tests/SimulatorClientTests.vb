@@ -31,6 +31,27 @@ Public Class SimulatorClientTests
         Assert.Equal({"active True", "pause True", "time 0001-01-01 10:00:00", "time 0001-04-10 10:00:00", "time 2026-04-10 10:00:00", "schedule True", "pause False", "active False"}, events.ToArray)
     End Sub
 
+    <Fact>
+    Public Sub ProgramEndsWhileTheClientIsConnected()
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim file As String = IO.Path.Combine(tempDir(), "TVB.ent")
+        Call New SydeDor.ELROREX_Drucker.Enterprise() With {.shortname = "TVB"}.save(file)
+        Dim exe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SydeDor.Example.exe")
+        Dim example As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """ """ & file & """ 127.0.0.1 " & CType(listener.LocalEndpoint, IPEndPoint).Port) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+        example.BeginOutputReadLine()
+        Try
+            Using sim As TcpClient = listener.AcceptTcpClient()
+                ' Enter ends the example while the simulator keeps the connection open.
+                example.StandardInput.WriteLine()
+                Assert.True(example.WaitForExit(10000))
+            End Using
+        Finally
+            If Not example.HasExited Then example.Kill()
+            listener.Stop()
+        End Try
+    End Sub
+
     Private Sub waitFor(ByVal events As Concurrent.ConcurrentQueue(Of String), ByVal count As Integer)
         Dim until As Date = Now.AddSeconds(10)
         Do While events.Count < count AndAlso Now < until

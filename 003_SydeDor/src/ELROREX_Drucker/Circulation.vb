@@ -30,9 +30,8 @@ Public Class Circulation
         If My.Computer.FileSystem.FileExists(savefile) Then
             'Falls der Circ schon existiert, aber aus irgendeinem Grund verändert werden soll:
             Dim lines As String = My.Computer.FileSystem.ReadAllText(savefile)
-            ' A String passed to Split becomes its first Char, so this splits on CR only. The
-            ' fields after the first keep a leading LF, which is why they are trimmed.
-            Dim line() As String = lines.Split(vbCrLf)
+            ' The fields are split at each CR-LF pair.
+            Dim line() As String = lines.Split({vbCrLf}, StringSplitOptions.None)
             enterprise = ent
             Me.line = line(0)
             Me.circulation = line(1).Trim
@@ -46,9 +45,6 @@ Public Class Circulation
             Catch ex As Exception
 
             End Try
-            ' Each setter sets modified again, so assignments after this line mark the object
-            ' modified once more.
-            modified = False
 
             nextL = line(5).Trim
             nextC = line(6).Trim
@@ -58,10 +54,20 @@ Public Class Circulation
             Catch ex As Exception
 
             End Try
+            ' Field 9 is the ";"-separated list, read as in the record branch below.
+            ttpName = New List(Of String)
+            Try
+                For Each ttpn As String In line(9).Split(";")
+                    If ttpn.Trim <> "" Then ttpName.Add(ttpn.Trim)
+                Next
+            Catch
+            End Try
 
             ' If the offset's text equals the shown line, the offset is reset. Example: line "5"
             ' with no visible line stored and offset 5 ends with offset 0.
             If departdifference.ToString = visibleline Then departdifference = 0
+            ' Last, because each setter above sets modified again.
+            modified = False
 
         Else
 
@@ -83,7 +89,6 @@ Public Class Circulation
             Catch ex As Exception
 
             End Try
-            modified = False
 
             nextL = line(5).Trim
             nextC = line(6).Trim
@@ -109,6 +114,7 @@ Public Class Circulation
             End Try
 
             If departdifference.ToString = visibleline Then departdifference = 0
+            modified = False
         End If
     End Sub
     Public Sub lookForNextCirc()
@@ -183,7 +189,7 @@ Public Class Circulation
     ''' </summary>
     Public Sub New(ByVal str As String, ByVal dest As Destination, ByVal stations As List(Of Station))
         Dim lines As String = str
-        Dim line() As String = lines.Split(vbCrLf)
+        Dim line() As String = lines.Split({vbCrLf}, StringSplitOptions.None)
         enterprise = Nothing
         ttpName = New List(Of String)
         Me.line = line(0)
@@ -197,8 +203,6 @@ Public Class Circulation
 
         End Try
 
-        modified = False
-
         nextL = Nothing
         nextC = Nothing
         nextCirc = Nothing
@@ -210,6 +214,7 @@ Public Class Circulation
 
 
         If departdifference.ToString = visibleline Then departdifference = 0
+        modified = False
     End Sub
     Public Sub save(ByVal file As String)
         ' Lines of exactly four characters starting with "999" are never written.
@@ -221,7 +226,7 @@ Public Class Circulation
     Public Overrides Function ToString() As String
         Dim ttpns As String = ""
 
-        ' ttpName is Nothing after a file load, and the For Each then throws. The catch leaves the
+        ' A run built with New() has no ttpName, and the For Each then throws. The catch leaves the
         ' list text empty.
         Try
             For Each ttpn As String In ttpName

@@ -77,6 +77,8 @@ Public Class DutyShip
         Dim ds As Date
 
         For Each temp In str.Split("~")
+            ' A roster saved without duties leaves one empty entry, which adds nothing.
+            If temp.Trim = "" Then Continue For
             fares = temp.Split(";")
             ds = New Date(CLng(fares(2)))
             result.Add(New Duty(v_enterprise.getCircByLineAndCirc(fares(0), fares(1)), ds, Me))

@@ -179,8 +179,9 @@ Public Class Enterprise
             Next
             Dim tiks() As String = My.Computer.FileSystem.ReadAllText(IO.Path.Combine(place, "data.fphtik")).Split(vbCrLf)
             For Each Str As String In tiks
-                ' Adding through the getter does not set the ticket-name changed flag.
-                ticketName.Add(Str)
+                ' Adding through the getter does not set the ticket-name changed flag. Blank lines
+                ' add no ticket.
+                If Str.Trim <> "" Then ticketName.Add(Str.Trim)
             Next
             Dim cost() As String = My.Computer.FileSystem.ReadAllText(IO.Path.Combine(place, "data.fphcost")).Split(vbCrLf)
             For Each Str As String In cost
@@ -386,9 +387,10 @@ Public Class Enterprise
         For Each kvp As KeyValuePair(Of Integer, String) In kvpList
             Dim stat As Station = getStationByInternalName(kvp.Value)
             If stat Is Nothing Then
-                Dim sa As New Haltestellenauswahl(kvp.Value, Me)
-                sa.ShowDialog()
-                stat = sa.ret
+                Using sa As New Haltestellenauswahl(kvp.Value, Me)
+                    sa.ShowDialog()
+                    stat = sa.ret
+                End Using
             End If
         Next
         For Each ttpstr As String In My.Computer.FileSystem.GetFiles(ttdata, FileIO.SearchOption.SearchTopLevelOnly, "*.ttp")

@@ -129,11 +129,12 @@ Partial Public Class Repository
         For Each ent As String In enterpriseShortNames
             ' A company in the .ent format is one file, copied as it is; a "(Deprecated)" one is its folder, zipped.
             If Not ent.EndsWith("(Deprecated)") Then My.Computer.FileSystem.CopyFile(System.IO.Path.Combine(v_localpath.Replace(System.IO.Path.GetFileName(v_localpath), ""), ent & ".ent"), System.IO.Path.Combine(folder, ent & ".ent"), True) : Continue For
-            Dim zip As New ZipFile
-            For Each file As String In My.Computer.FileSystem.GetFiles(v_localpath.Replace(System.IO.Path.GetFileName(v_localpath), "") & "\" & ent.Replace("(Deprecated)", ""), FileIO.SearchOption.SearchAllSubDirectories, "*")
-                zip.AddFile(file, "")
-            Next
-            zip.Save(folder & "\" & ent & ".fphent")
+            Using zip As New ZipFile
+                For Each file As String In My.Computer.FileSystem.GetFiles(v_localpath.Replace(System.IO.Path.GetFileName(v_localpath), "") & "\" & ent.Replace("(Deprecated)", ""), FileIO.SearchOption.SearchAllSubDirectories, "*")
+                    zip.AddFile(file, "")
+                Next
+                zip.Save(folder & "\" & ent & ".fphent")
+            End Using
         Next
     End Sub
 

@@ -16,13 +16,13 @@ Public Class TicketCost
 
             s = infoline
             ' The line needs at least three fields, name;step;cost. Fewer fields throw
-            ' IndexOutOfRangeException, and a non-numeric step or cost makes CInt throw.
+            ' IndexOutOfRangeException, and a non-numeric step or cost makes CInt or CDbl throw.
             a = s.Split(";"c)
             ' Assigning through the properties sets modified, so an entry parsed from a line also
             ' starts out as modified.
             ticketname = a(0)
             paymentstep = CInt(a(1))
-            cost = CInt(a(2))
+            cost = CDbl(a(2))
         End Sub
         Public Sub New(ByVal ticketname As String, ByVal pmstep As Integer, ByVal enterprise As Enterprise)
 
