@@ -348,9 +348,10 @@ Public Class EditorTests
         ' Editing drops the first stop and the following route; looking at a stop changes nothing.
         klick(Sub() doppelklick(lv, "7"),
               Sub(f)
-                  CType(c(f, "lv_stops"), ListView).Items(1).Selected = True
-                  CType(c(f, "lv_stops"), ListView).Items(1).Selected = False
-                  CType(c(f, "lv_stops"), ListView).Items(0).Selected = True
+                  Dim stops As ListView = c(f, "lv_stops")
+                  stops.Items(1).Selected = True
+                  stops.Items(1).Selected = False
+                  stops.Items(0).Selected = True
                   c(f, "cmd_remove_station").PerformClick()
                   c(f, "comb_next_drive").Text = ""
                   c(f, "txt_visibleline").Text = "7E"

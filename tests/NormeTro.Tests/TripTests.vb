@@ -163,6 +163,7 @@ Public Class TripTests
         Dim cdl2 As NormeTro.continue_duty_line = Top(Of NormeTro.continue_duty_line)()
         Assert.Equal("10:30", cdl2.Dutydisplay1.lbl_depart.Text)
         Assert.Equal("11:30", cdl2.Dutydisplay2.lbl_depart.Text)
+        ' The driver taps the later trip, then the first one again.
         Click(cdl2.Dutydisplay2.lbl_line)
         Click(cdl2.Dutydisplay1.lbl_line)
         Click(cdl2.PictureBox3)

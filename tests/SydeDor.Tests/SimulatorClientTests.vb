@@ -1,6 +1,7 @@
 Imports System.Collections
 Imports System.Net
 Imports System.Net.Sockets
+Imports SydeDor.ELROREX_Drucker
 
 ''' <summary>
 ''' OMSI_Client against a loopback listener standing in for the simulator.
@@ -36,7 +37,7 @@ Public Class SimulatorClientTests
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         Dim file As String = IO.Path.Combine(tempDir(), "TVB.ent")
-        Call New SydeDor.ELROREX_Drucker.Enterprise() With {.shortname = "TVB"}.save(file)
+        Call New Enterprise With {.shortname = "TVB"}.save(file)
         Dim exe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SydeDor.Example.exe")
         Dim example As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """ """ & file & """ 127.0.0.1 " & CType(listener.LocalEndpoint, IPEndPoint).Port) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
         example.BeginOutputReadLine()

@@ -50,7 +50,7 @@ Public Class Circulation
             nextC = line(6).Trim
 
             Try
-                visibleline = line(8).Trim
+                visibleline = line(8)
             Catch ex As Exception
 
             End Try
