@@ -201,7 +201,7 @@ Public Class EditorTests
     End Function
 
     <Fact>
-    Public Sub F01_StartOpensTheEditor()
+    Public Sub StartOpensTheEditor()
         Dim main As Type = GetType(Hauptform).Assembly.GetType("FenmeDor.My.MyApplication")
         Dim shown As Form = Nothing
         klick(Sub() main.GetMethod("Main", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Static).Invoke(Nothing, {New String() {}}),
@@ -214,7 +214,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub F02_NewCompanyWithoutTemplate()
+    Public Sub NewCompanyWithoutTemplate()
         drueck("OhneVorlageToolStripMenuItem")
         c(hf, "txt_longname").Text = "Neue Verkehrsbetriebe"
         c(hf, "txt_shortname").Text = "NVB"
@@ -224,7 +224,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub F03_HofImport()
+    Public Sub HofImport()
         Dim hof As String = String.Join(vbCrLf, {"", "[name]", "Hofbetrieb", "", "[addterminus]", "101", "Bahnhof", "x", "Bahnhof", "oben", "Bahnhof", "",
             "[addbusstop]", "Markt_i", "Markt", "Stadt", "", "[addbusstop]", "Bahnhof_i", "Bahnhof", "Stadt", "",
             "[infosystem_trip]", "501", "x", "101", "[infosystem_busstop_list]", "2", "Markt_i", "Bahnhof_i", ""})
@@ -237,7 +237,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub F04_LoadEntFphentFphinfo()
+    Public Sub LoadEntFphentFphinfo()
         Dim src As Enterprise = beispiel()
         src.save(pfad("TVB.ent"))
         Dim alt As String = pfad("alt")
@@ -267,7 +267,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub F05_SaveIntoRepositoryIntoFileAndSpeichern()
+    Public Sub SaveIntoRepositoryIntoFileAndSpeichern()
         oeffneBeispiel()
         neuesRepository()
         drueck("ImRepositoryToolStripMenuItem", ok)
@@ -281,7 +281,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub F06_Destinations()
+    Public Sub Destinations()
         oeffneBeispiel()
         Dim lv As ListView = c(hf, "lv_targets")
         drueck("cmd_add_target", dialog("cmd_speichern", "nud_targetcode", 102, "txt_destination_intern", "Markt", "txt_destination_oneline", "Markt M", "cb_top_fat", True))
@@ -296,7 +296,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub F07_Stops()
+    Public Sub Stops()
         oeffneBeispiel()
         Dim lv As ListView = c(hf, "lv_stations")
         ' The fare-step rows that start or end in a zone.
@@ -317,7 +317,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub F08_RoutesWithTheirStops()
+    Public Sub RoutesWithTheirStops()
         oeffneBeispiel()
         Dim lv As ListView = c(hf, "lv_circulations")
         ' A new route 7/02 Bahnhof -> Markt (4 min), followed by route 5/01.
@@ -367,7 +367,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub F09_Duties()
+    Public Sub Duties()
         oeffneBeispiel()
         Dim lv As ListView = c(hf, "lv_dutyShips")
         drueck("cmd_add_dutyShip",
@@ -402,7 +402,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub F10_FareStepsTicketsAndPrices()
+    Public Sub FareStepsTicketsAndPrices()
         oeffneBeispiel()
         klick(Sub() doppelklick(c(hf, "lv_paymentsteps"), "1", "2"), eingabe("3"))
         Assert.Equal(3, ent().getPaymentStepByStartAndStop(1, 2).paymentstep)
@@ -418,7 +418,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub F11_TimetableImport()
+    Public Sub TimetableImport()
         oeffneBeispiel()
         Dim tt As String = pfad("TTData")
         IO.Directory.CreateDirectory(tt)
@@ -438,7 +438,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub F12_RepositoryTab()
+    Public Sub RepositoryTab()
         oeffneBeispiel()
         neuesRepository()
         drueck("ImRepositoryToolStripMenuItem", ok)
@@ -478,7 +478,7 @@ Public Class EditorTests
     End Function
 
     <Fact>
-    Public Sub F13_ProgressOverlayDuringLongSteps()
+    Public Sub ProgressOverlayDuringLongSteps()
         Dim seen As New List(Of String)
         beispiel().save(pfad("TVB.ent"))
         drueck("LadenToolStripMenuItem", ok, datei(pfad("TVB.ent")), overlay("Lade Unternehmen", seen))

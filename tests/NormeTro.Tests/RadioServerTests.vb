@@ -4,7 +4,7 @@ Imports System.Threading
 Imports SydeDor.ELROREX_Drucker
 
 ''' <summary>
-''' N7 radio (with the query server stand-in), N8 about view, N9 link Server over loopback.
+''' The radio (with the query server stand-in), the about view and the link Server over loopback.
 ''' </summary>
 Public Class RadioServerTests
     Private Shared Sub WaitFor(cond As Func(Of Boolean))

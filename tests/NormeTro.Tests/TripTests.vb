@@ -1,7 +1,7 @@
 Imports SydeDor.ELROREX_Drucker
 
 ''' <summary>
-''' N1–N6: start, company picker, line/route or duty, start time, trip view, clock, pause and menu,
+''' Start, company picker, line/route or duty, start time, trip view, clock, pause and menu,
 ''' driven through the forms with a small company in the data folder.
 ''' </summary>
 Public Class TripTests

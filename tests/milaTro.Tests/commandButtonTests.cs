@@ -11,7 +11,7 @@ namespace milaTro.Tests
 {
     public class commandButtonTests
     {
-        // M3: the button paints the description under its text and the chosen icon, and clicks
+        // The button paints the description under its text and the chosen icon, and clicks
         // like a Button.
         [Fact]
         public void commandButton_paintsDescriptionAndIconAndClicks()
@@ -40,7 +40,7 @@ namespace milaTro.Tests
             }
         }
 
-        // M3: its smart tag sets Description and the icon through the designer and lists them.
+        // Its smart tag sets Description and the icon through the designer and lists them.
         [Fact]
         public void smartTag_setsThroughDesignerAndListsItems()
         {

@@ -11,7 +11,7 @@ namespace milaTro.Tests
 {
     public class messageBoxExTests
     {
-        // M1: off Windows the classic MessageBox comes up; its body is the instruction, a blank
+        // Off Windows the classic MessageBox comes up; its body is the instruction, a blank
         // line and the content, and without an instruction just the content.
         [Fact]
         public void Show_buildsClassicBody()

@@ -10,7 +10,7 @@ namespace milaTro.Tests
 {
     public class progressOverlayTests
     {
-        // M2: the box lies over the owner's controls with the given texts and progress, is
+        // The box lies over the owner's controls with the given texts and progress, is
         // refreshed in place by a second showOverlay, and hideOverlay takes it away again.
         [Fact]
         public void showOverlay_coversOwnerAndHideOverlayLeavesIt()
@@ -47,7 +47,7 @@ namespace milaTro.Tests
             }
         }
 
-        // M5: the smart tag, reached through the designer that the designer host attaches, sets
+        // The smart tag, reached through the designer that the designer host attaches, sets
         // properties so that the host hears of the change, and lists its header and properties.
         [Fact]
         public void smartTag_setsThroughDesignerAndListsItems()

@@ -25,7 +25,7 @@ namespace milaTro.Tests
             return wizard.Controls.Cast<Control>().SelectMany(c => c.Controls.OfType<Button>()).Single(b => b.Text == text);
         }
 
-        // M4: Next stays on a page that is not valid; on a valid one the page's data reaches the
+        // Next stays on a page that is not valid; on a valid one the page's data reaches the
         // next page, each change raises pageChanged, Back goes back, and Next on the last page
         // ("Fertig stellen") gathers its data and closes with OK.
         [Fact]
