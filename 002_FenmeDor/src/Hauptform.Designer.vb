@@ -31,7 +31,7 @@ Partial Class Hauptform
         Me.txt_longname = New System.Windows.Forms.TextBox
         Me.Label2 = New System.Windows.Forms.Label
         Me.txt_shortname = New System.Windows.Forms.TextBox
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.cmd_refresh = New System.Windows.Forms.Button
         Me.TabPage4 = New System.Windows.Forms.TabPage
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.cmd_remove_target = New System.Windows.Forms.Button
@@ -202,7 +202,7 @@ Partial Class Hauptform
         Me.TableLayoutPanel3.Controls.Add(Me.txt_longname, 1, 0)
         Me.TableLayoutPanel3.Controls.Add(Me.Label2, 0, 1)
         Me.TableLayoutPanel3.Controls.Add(Me.txt_shortname, 1, 1)
-        Me.TableLayoutPanel3.Controls.Add(Me.Button1, 1, 2)
+        Me.TableLayoutPanel3.Controls.Add(Me.cmd_refresh, 1, 2)
         Me.TableLayoutPanel3.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel3.Location = New System.Drawing.Point(3, 3)
         Me.TableLayoutPanel3.Name = "TableLayoutPanel3"
@@ -251,14 +251,14 @@ Partial Class Hauptform
         Me.txt_shortname.Size = New System.Drawing.Size(620, 20)
         Me.txt_shortname.TabIndex = 3
         '
-        'Button1
+        'cmd_refresh
         '
-        Me.Button1.Location = New System.Drawing.Point(198, 55)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(131, 23)
-        Me.Button1.TabIndex = 4
-        Me.Button1.Text = "Aktualisieren erzwingen"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.cmd_refresh.Location = New System.Drawing.Point(198, 55)
+        Me.cmd_refresh.Name = "cmd_refresh"
+        Me.cmd_refresh.Size = New System.Drawing.Size(131, 23)
+        Me.cmd_refresh.TabIndex = 4
+        Me.cmd_refresh.Text = "Aktualisieren erzwingen"
+        Me.cmd_refresh.UseVisualStyleBackColor = True
         '
         'TabPage4
         '
@@ -1099,7 +1099,7 @@ Partial Class Hauptform
     Friend WithEvents cmd_remove_ticket As System.Windows.Forms.Button
     Friend WithEvents lb_tickets As System.Windows.Forms.ListBox
     Friend WithEvents cmd_add_ticket As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents cmd_refresh As System.Windows.Forms.Button
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents txt_repositoryname As System.Windows.Forms.TextBox

@@ -156,7 +156,7 @@ Public Class Hauptform
     ''' <summary>
     ''' Lädt sämtliche Funktionen zum Anzeigen von Daten neu.
     ''' </summary>
-    Private Sub refresh_data() Handles Button1.Click
+    Private Sub refresh_data() Handles cmd_refresh.Click
         ' Redraws every list from the current company. Each handler clears its list first, so
         ' calling this repeatedly gives the same result.
         enterprise_changed()
@@ -206,7 +206,7 @@ Public Class Hauptform
     ''' </summary>
     ''' <param name="sender">Das Steuerelement, das diesen Event ausfürht.</param>
     ''' <param name="e">Die Eventargumente.</param>
-    Private Sub lv_targets_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lv_targets.DoubleClick
+    Private Sub lv_targets_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lv_targets.DoubleClick
         If lv_targets.SelectedItems.Count = 1 Then
             ' Column 0 holds the target code, which CInt parses. A code that is not a whole number
             ' throws here.
@@ -247,7 +247,7 @@ Public Class Hauptform
     ''' </summary>
     ''' <param name="sender">Das Steuerelement, das diesen Event ausfürht.</param>
     ''' <param name="e">Die Eventargumente.</param>
-    Private Sub lv_stations_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lv_stations.DoubleClick
+    Private Sub lv_stations_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lv_stations.DoubleClick
         If lv_stations.SelectedItems.Count = 1 Then
             ' Column 2 is "OMSI Intern". Stations are looked up by that internal name, not by the
             ' city or station shown first.
@@ -287,11 +287,11 @@ Public Class Hauptform
     ''' </summary>
     ''' <param name="sender">Das Steuerelement, das diesen Event ausfürht.</param>
     ''' <param name="e">Die Eventargumente.</param>
-    Private Sub lv_circulations_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lv_circulations.DoubleClick
+    Private Sub lv_circulations_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lv_circulations.DoubleClick
         If lv_circulations.SelectedItems.Count = 1 Then
             ' A route is identified by the pair of line and route text in the first two columns.
-            Dim haltestelle As New Route_bearbeiten(enterprise.getCircByLineAndCirc(lv_circulations.SelectedItems(0).SubItems(0).Text, lv_circulations.SelectedItems(0).SubItems(1).Text), Me)
-            haltestelle.ShowDialog()
+            Dim route As New Route_bearbeiten(enterprise.getCircByLineAndCirc(lv_circulations.SelectedItems(0).SubItems(0).Text, lv_circulations.SelectedItems(0).SubItems(1).Text), Me)
+            route.ShowDialog()
         End If
     End Sub
 
@@ -337,7 +337,7 @@ Public Class Hauptform
     ''' </summary>
     ''' <param name="sender">Das Steuerelement, das diesen Event ausfürht.</param>
     ''' <param name="e">Die Eventargumente.</param>
-    Private Sub lv_dutyShips_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lv_dutyShips.DoubleClick
+    Private Sub lv_dutyShips_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lv_dutyShips.DoubleClick
         If lv_dutyShips.SelectedItems.Count = 1 Then
             Dim ship As New Schicht_bearbeiten(enterprise.getDutyShipByID(lv_dutyShips.SelectedItems(0).Text), Me)
             ship.ShowDialog()

@@ -56,7 +56,7 @@ Partial Class Route_bearbeiten
         Me.cmd_add_station = New System.Windows.Forms.Button()
         Me.cmd_remove_station = New System.Windows.Forms.Button()
         Me.cmd_higher = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.cmd_lower = New System.Windows.Forms.Button()
         Me.cb_service_drive = New System.Windows.Forms.CheckBox()
         Me.comb_destination = New System.Windows.Forms.ComboBox()
         Me.comb_next_drive = New System.Windows.Forms.ComboBox()
@@ -325,7 +325,7 @@ Partial Class Route_bearbeiten
         Me.TableLayoutPanel4.Controls.Add(Me.cmd_add_station, 0, 0)
         Me.TableLayoutPanel4.Controls.Add(Me.cmd_remove_station, 0, 4)
         Me.TableLayoutPanel4.Controls.Add(Me.cmd_higher, 0, 1)
-        Me.TableLayoutPanel4.Controls.Add(Me.Button1, 0, 3)
+        Me.TableLayoutPanel4.Controls.Add(Me.cmd_lower, 0, 3)
         Me.TableLayoutPanel4.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel4.Location = New System.Drawing.Point(528, 5)
         Me.TableLayoutPanel4.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
@@ -498,15 +498,15 @@ Partial Class Route_bearbeiten
         Me.cmd_higher.Text = "/\"
         Me.cmd_higher.UseVisualStyleBackColor = True
         '
-        'Button1
+        'cmd_lower
         '
-        Me.Button1.Location = New System.Drawing.Point(4, 344)
-        Me.Button1.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(40, 31)
-        Me.Button1.TabIndex = 3
-        Me.Button1.Text = "\/"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.cmd_lower.Location = New System.Drawing.Point(4, 344)
+        Me.cmd_lower.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.cmd_lower.Name = "cmd_lower"
+        Me.cmd_lower.Size = New System.Drawing.Size(40, 31)
+        Me.cmd_lower.TabIndex = 3
+        Me.cmd_lower.Text = "\/"
+        Me.cmd_lower.UseVisualStyleBackColor = True
         '
         'cb_service_drive
         '
@@ -596,7 +596,7 @@ Partial Class Route_bearbeiten
     Friend WithEvents cmd_add_station As System.Windows.Forms.Button
     Friend WithEvents cmd_remove_station As System.Windows.Forms.Button
     Friend WithEvents cmd_higher As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents cmd_lower As System.Windows.Forms.Button
     Friend WithEvents comb_destination As System.Windows.Forms.ComboBox
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents comb_next_drive As System.Windows.Forms.ComboBox

@@ -155,7 +155,7 @@ Public Class Route_bearbeiten
     ''' <summary>
     ''' Runs on every change in the editor fields and writes them back into the selected row.
     ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_city.TextChanged, cmb_stations.TextChanged, nud_time_distance.ValueChanged, txt_busstieg.TextChanged
+    Private Sub fields_changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_city.TextChanged, cmb_stations.TextChanged, nud_time_distance.ValueChanged, txt_busstieg.TextChanged
         If cmb_city.Items.Contains(cmb_city.Text) Then
             cmb_city.BackColor = Color.Lime
         Else
@@ -219,7 +219,7 @@ Public Class Route_bearbeiten
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub cmd_lower_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_lower.Click
         Dim old_index As Integer
         Dim actual_listviewitem As ListViewItem
         ' From the lowest selected row up, so adjacent selected rows move down together.
