@@ -72,16 +72,16 @@ Public Class DutyShip
     Public Function string2Dutys(ByVal str As String) As List(Of Duty)
 
         Dim result As New List(Of Duty)
-        Dim temp As String
-        Dim fares() As String
-        Dim ds As Date
+        Dim entry As String
+        Dim fields() As String
+        Dim depart As Date
 
-        For Each temp In str.Split("~")
+        For Each entry In str.Split("~")
             ' A roster saved without duties leaves one empty entry, which adds nothing.
-            If temp.Trim = "" Then Continue For
-            fares = temp.Split(";")
-            ds = New Date(CLng(fares(2)))
-            result.Add(New Duty(v_enterprise.getCircByLineAndCirc(fares(0), fares(1)), ds, Me))
+            If entry.Trim = "" Then Continue For
+            fields = entry.Split(";")
+            depart = New Date(CLng(fields(2)))
+            result.Add(New Duty(v_enterprise.getCircByLineAndCirc(fields(0), fields(1)), depart, Me))
         Next
         Return result
     End Function

@@ -170,15 +170,15 @@ Public Class Enterprise
             For Each Str As String In My.Computer.FileSystem.GetFiles(place, FileIO.SearchOption.SearchAllSubDirectories, "*.fphduty")
                 dutyShips.Add(New DutyShip(Str, Me))
             Next
-            Dim tik() As String = My.Computer.FileSystem.ReadAllText(IO.Path.Combine(place, "data.fphpms")).Split(vbCrLf)
-            For Each Str As String In tik
+            Dim pms() As String = My.Computer.FileSystem.ReadAllText(IO.Path.Combine(place, "data.fphpms")).Split(vbCrLf)
+            For Each Str As String In pms
                 ' Lines without ";" are skipped, which also covers empty lines.
                 If Str.Contains(";") Then
                     paymentSteps.Add(New PaymentStep(Str, Me))
                 End If
             Next
-            Dim tiks() As String = My.Computer.FileSystem.ReadAllText(IO.Path.Combine(place, "data.fphtik")).Split(vbCrLf)
-            For Each Str As String In tiks
+            Dim tickets() As String = My.Computer.FileSystem.ReadAllText(IO.Path.Combine(place, "data.fphtik")).Split(vbCrLf)
+            For Each Str As String In tickets
                 ' Adding through the getter does not set the ticket-name changed flag. Blank lines
                 ' add no ticket.
                 If Str.Trim <> "" Then ticketName.Add(Str.Trim)
@@ -705,18 +705,18 @@ Public Class Enterprise
     End Function
 
     Public Function getDestinationByID(id As Integer) As Destination
-        For Each Circular As Destination In v_destinations
-            If Circular.targetcode = id Then
-                Return Circular
+        For Each dest As Destination In v_destinations
+            If dest.targetcode = id Then
+                Return dest
             End If
         Next
         Return Nothing
     End Function
 
     Public Function getDutyShipByID(id As String) As DutyShip
-        For Each Circular As DutyShip In v_dutyShips
-            If Circular.id = id Then
-                Return Circular
+        For Each duty As DutyShip In v_dutyShips
+            If duty.id = id Then
+                Return duty
             End If
         Next
         Return Nothing
