@@ -224,7 +224,7 @@ Public Class RBL
 
     End Sub
     Dim mv As MainView
-    Private Sub Stop_control1_MouseClick(ByRef Stopp As Stop_control) Handles Stop_control8.OnClicked, Stop_control7.OnClicked, Stop_control6.OnClicked, Stop_control5.OnClicked
+    Private Sub lower_rows_OnClicked(ByRef Stopp As Stop_control) Handles Stop_control8.OnClicked, Stop_control7.OnClicked, Stop_control6.OnClicked, Stop_control5.OnClicked
         Try
             ' The new position is the stop's index in its own way. Errors, such as a blank row
             ' with no station, are swallowed and the position stays as it was.
@@ -236,7 +236,7 @@ Public Class RBL
 
     End Sub
 
-    Private Sub Stop_control1_MouseRightClick(ByRef Stopp As Stop_control) Handles Stop_control7.OnRightClick, Stop_control6.OnRightClick, Stop_control5.OnRightClick, Stop_control4.OnRightClick, Stop_control3.OnRightClick, Stop_control2.OnRightClick, Stop_control1.OnRightClick, Stop_control8.OnRightClick
+    Private Sub rows_OnRightClick(ByRef Stopp As Stop_control) Handles Stop_control7.OnRightClick, Stop_control6.OnRightClick, Stop_control5.OnRightClick, Stop_control4.OnRightClick, Stop_control3.OnRightClick, Stop_control2.OnRightClick, Stop_control1.OnRightClick, Stop_control8.OnRightClick
         ' Right click only toggles the row's menu and does not move the position.
         Stopp.menu = Not Stopp.menu
     End Sub
@@ -246,7 +246,7 @@ Public Class RBL
     ''' "FOLGEKURS " row opens the follow-on run view on top of the main panel instead of moving
     ''' the position.
     ''' </summary>
-    Private Sub Stop_control4_OnClicked(ByRef Stopp As Stop_control) Handles Stop_control4.OnClicked, Stop_control3.OnClicked, Stop_control2.OnClicked, Stop_control1.OnClicked
+    Private Sub upper_rows_OnClicked(ByRef Stopp As Stop_control) Handles Stop_control4.OnClicked, Stop_control3.OnClicked, Stop_control2.OnClicked, Stop_control1.OnClicked
         If Me.dutyship Is Nothing Then
             Try
                 actstop = Stopp.station.circulation.way.IndexOf(Stopp.station)

@@ -105,7 +105,7 @@ Public Class continue_duty_line
     ''' <summary>
     ''' Shared by all four displays so that only one stays selected.
     ''' </summary>
-    Private Sub Dutydisplay1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dutydisplay4.clicked, Dutydisplay3.clicked, Dutydisplay2.clicked, Dutydisplay1.clicked
+    Private Sub Dutydisplay_clicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dutydisplay4.clicked, Dutydisplay3.clicked, Dutydisplay2.clicked, Dutydisplay1.clicked
         Dim clickedDutydisplay As Dutydisplay = sender
         Dutydisplay1.isSelected = False
         Dutydisplay2.isSelected = False
@@ -138,7 +138,7 @@ Public Class continue_duty_line
     ''' <summary>
     ''' Fires for both pickers; the duty mode hides them and ignores changes.
     ''' </summary>
-    Private Sub select_hour_Load() Handles select_hour.TextChange, select_minite.TextChange
+    Private Sub select_time_TextChanged() Handles select_hour.TextChange, select_minite.TextChange
         If Not isDutyMode Then
             ' A morning hour picked after 18:00 is taken as tomorrow, e.g. at 21:30, picking 05:10
             ' gives tomorrow 05:10.
