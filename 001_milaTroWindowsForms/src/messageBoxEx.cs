@@ -124,10 +124,8 @@ namespace milaTro.Windows.Forms{
             int pnButton;
             // Only pnButton is read after this call.
             nativeMethods.TaskDialog(Pointer, System.IntPtr.Zero, Title, mainInstruction, Content, TDButtons, TDIcon, out pnButton);
-            // get the return value as int
-            int dialogResult = pnButton;
             // convert int to DialogResult as:
-            switch (dialogResult){
+            switch (pnButton){
                 // The ids below follow the Win32 button ids, so 1 is OK, 2 Cancel, 4 Retry, 6 Yes
                 // and 7 No.
                 case 2:
