@@ -494,12 +494,8 @@ Public Class Hauptform
                     My.Computer.FileSystem.CreateDirectory(IO.Path.GetTempPath() & "\ELROREX Drucker")
 
                     'Datei entpacken
-                    Dim zipfile As String = .FileName
-                    ' This folder string is built again for the constructor and for the delete
-                    ' call below. All of them must stay identical, because the folder that is
-                    ' filled, loaded and deleted has to be one and the same.
                     Dim tmptarget As String = IO.Path.GetTempPath() & "\ELROREX Drucker"
-                    Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(zipfile)
+                    Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(.FileName)
                         Dim entry As Ionic.Zip.ZipEntry
                         For Each entry In zip
                             ' Only entries that resolve inside the temp folder are extracted;
@@ -512,10 +508,10 @@ Public Class Hauptform
                     End Using
 
                     'Unternehmen laden
-                    enterprise = New ELROREX_Drucker.Enterprise(IO.Path.GetTempPath() & "\ELROREX Drucker", False)
+                    enterprise = New ELROREX_Drucker.Enterprise(tmptarget, False)
 
                     'Temporären Ordner löschen
-                    My.Computer.FileSystem.DeleteDirectory(IO.Path.GetTempPath() & "\ELROREX Drucker", FileIO.DeleteDirectoryOption.DeleteAllContents)
+                    My.Computer.FileSystem.DeleteDirectory(tmptarget, FileIO.DeleteDirectoryOption.DeleteAllContents)
                 ElseIf IO.Path.GetExtension(.FileName).Contains("ent") Then
                     'Das Unternehmen ist ein ELROREX Drucker Unternehmen, es kann direkt geladen werden.
                     enterprise = New ELROREX_Drucker.Enterprise(.FileName, False)
@@ -567,12 +563,8 @@ Public Class Hauptform
                 My.Computer.FileSystem.CreateDirectory(IO.Path.GetTempPath() & "\ELROREX Drucker")
 
                 'Datei entpacken
-                Dim zipfile As String = .FileName
-                ' This folder string is built again for the constructor and for the delete call
-                ' below. All of them must stay identical, because the folder that is filled,
-                ' loaded and deleted has to be one and the same.
                 Dim tmptarget As String = IO.Path.GetTempPath() & "\ELROREX Drucker"
-                Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(zipfile)
+                Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(.FileName)
                     Dim entry As Ionic.Zip.ZipEntry
                     For Each entry In zip
                         If Not liegtImOrdner(tmptarget, entry.FileName) Then Continue For
@@ -581,10 +573,10 @@ Public Class Hauptform
                 End Using
 
                 'Unternehmen laden
-                enterprise = New ELROREX_Drucker.Enterprise(IO.Path.GetTempPath() & "\ELROREX Drucker", False)
+                enterprise = New ELROREX_Drucker.Enterprise(tmptarget, False)
 
                 'Temporären Ordner löschen
-                My.Computer.FileSystem.DeleteDirectory(IO.Path.GetTempPath() & "\ELROREX Drucker", FileIO.DeleteDirectoryOption.DeleteAllContents)
+                My.Computer.FileSystem.DeleteDirectory(tmptarget, FileIO.DeleteDirectoryOption.DeleteAllContents)
 
                 'Alles OK, Daten wurden geladen
                 MsgBox("Verkehrsunternehmen wurde erfolgreich geladen")
