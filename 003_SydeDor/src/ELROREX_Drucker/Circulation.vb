@@ -29,9 +29,8 @@ Public Class Circulation
 
         If My.Computer.FileSystem.FileExists(savefile) Then
             'Falls der Circ schon existiert, aber aus irgendeinem Grund verändert werden soll:
-            Dim lines As String = My.Computer.FileSystem.ReadAllText(savefile)
             ' The fields are split at each CR-LF pair.
-            Dim line() As String = lines.Split({vbCrLf}, StringSplitOptions.None)
+            Dim line() As String = My.Computer.FileSystem.ReadAllText(savefile).Split({vbCrLf}, StringSplitOptions.None)
             enterprise = ent
             Me.line = line(0)
             Me.circulation = line(1).Trim
@@ -73,9 +72,8 @@ Public Class Circulation
 
 
             'Falls der Circ neu ist, also geladen wird:
-            Dim lines As String = savefile
             ' Here the argument is not a path but one "$"-separated record.
-            Dim line() As String = lines.Split("$")
+            Dim line() As String = savefile.Split("$")
             enterprise = ent
 
             Me.line = line(0)
@@ -103,8 +101,7 @@ Public Class Circulation
             ' Field 9 is a ";"-separated list. Blank entries are skipped, and a missing field
             ' leaves the list empty.
             Try
-                Dim priority As String = line(9)
-                For Each ttpn As String In priority.Split(";")
+                For Each ttpn As String In line(9).Split(";")
                     If ttpn.Trim = "" Then Continue For
                     ttpName.Add(ttpn.Trim)
 
@@ -188,8 +185,7 @@ Public Class Circulation
     ''' destination is passed in.
     ''' </summary>
     Public Sub New(ByVal str As String, ByVal dest As Destination, ByVal stations As List(Of Station))
-        Dim lines As String = str
-        Dim line() As String = lines.Split({vbCrLf}, StringSplitOptions.None)
+        Dim line() As String = str.Split({vbCrLf}, StringSplitOptions.None)
         enterprise = Nothing
         ttpName = New List(Of String)
         Me.line = line(0)
@@ -218,7 +214,7 @@ Public Class Circulation
     End Sub
     Public Sub save(ByVal file As String)
         ' Lines of exactly four characters starting with "999" are never written.
-        If line.Length = 4 And line.ToString.StartsWith("999") Then
+        If line.Length = 4 And line.StartsWith("999") Then
         Else
             My.Computer.FileSystem.WriteAllText(file, Me.ToString, False)
         End If

@@ -9,10 +9,9 @@ Public Class Destination
         Dim dests() As String
         If My.Computer.FileSystem.FileExists(savefile) Then
 
-            Dim dest As String = My.Computer.FileSystem.ReadAllText(savefile)
             ' Splits on CR only, as the String becomes its first Char. The trimmed fields lose the
             ' leftover LF.
-            dests = dest.Split(vbCrLf)
+            dests = My.Computer.FileSystem.ReadAllText(savefile).Split(vbCrLf)
 
 
         Else
@@ -82,8 +81,7 @@ Public Class Destination
     ''' Offline parse. With no enterprise, linetarget cannot be used.
     ''' </summary>
     Public Sub New(ByVal str As String)
-        Dim lines As String = str
-        Dim line() As String = lines.Split(vbCrLf)
+        Dim line() As String = str.Split(vbCrLf)
 
         targetcode = line(0)
         Me.destination_intern = line(1).Trim

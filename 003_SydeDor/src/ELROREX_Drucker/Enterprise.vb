@@ -414,7 +414,7 @@ Public Class Enterprise
                     ' The numbered stop is resolved through the Busstops.cfg list. A number that
                     ' is not in the list adds no stop, and the trip then matches no circulation of
                     ' full length.
-                    Dim nr As Integer = CInt((ttp(x + 1).Trim))
+                    Dim nr As Integer = CInt(ttp(x + 1).Trim)
                     For Each kvp As KeyValuePair(Of Integer, String) In kvpList
                         If kvp.Key = nr Then
                             curstations.Add(kvp.Value)
@@ -425,7 +425,7 @@ Public Class Enterprise
                 ElseIf ttp(x).Contains("[profile_man_arr_time]") Then
                     ' Each line gives a stop index into the matched way and its value. Val reads the
                     ' "." of the file under any culture, for example "2.5" → 2.5.
-                    profile.Add((New KeyValuePair(Of Integer, Double)(CInt(ttp(x + 1).Trim), Val(ttp(x + 2).Trim))))
+                    profile.Add(New KeyValuePair(Of Integer, Double)(CInt(ttp(x + 1).Trim), Val(ttp(x + 2).Trim)))
                 End If
                 x += 1
             Loop Until x >= (ttp.Length - 1)
@@ -459,7 +459,7 @@ Public Class Enterprise
             circ.ttpName.Add(irl)
             For Each times In profile
                 ' The key indexes way directly, so an index outside the way throws here.
-                circ.way(times.Key).difference = CDbl(times.Value)
+                circ.way(times.Key).difference = times.Value
             Next
             circ.way(circ.way.Count - 1).difference = difference
         Next
@@ -511,9 +511,8 @@ Public Class Enterprise
     ''' </summary>
     ''' <returns>Decryted Enterprise. When not possible return null</returns>
     Public Shared Function decrypt(entfile As String) As Enterprise
-        Dim entPath As String = entfile
         Dim tempDir As String = IO.Path.GetTempPath & "\ELROREX Drucker\tempent"
-        Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(entPath)
+        Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(entfile)
             Dim e As Ionic.Zip.ZipEntry
             ' The trailing separator keeps a sibling folder such as "tempent2" from passing the
             ' prefix test. Any entry whose resolved path leaves the folder, such as "..\x.txt", is
@@ -528,8 +527,8 @@ Public Class Enterprise
             Next
         End Using
         ' The folder is deleted only after the enterprise has finished loading from it.
-        Dim ent As New Enterprise(IO.Path.GetTempPath & "\ELROREX Drucker\tempent")
-        My.Computer.FileSystem.DeleteDirectory(IO.Path.GetTempPath & "\ELROREX Drucker\tempent", FileIO.DeleteDirectoryOption.DeleteAllContents)
+        Dim ent As New Enterprise(tempDir)
+        My.Computer.FileSystem.DeleteDirectory(tempDir, FileIO.DeleteDirectoryOption.DeleteAllContents)
         Return ent
     End Function
 
@@ -809,7 +808,7 @@ Public Class Enterprise
         str &= vbCrLf & "{end pms}"
         str &= vbCrLf & "{tickets}"
         For Each Tik As String In v_ticketName
-            str &= vbCrLf & Tik.ToString.Replace(vbCrLf, "$")
+            str &= vbCrLf & Tik.Replace(vbCrLf, "$")
         Next
         str &= vbCrLf & "{end tickets}"
         str &= vbCrLf & "{costs}"

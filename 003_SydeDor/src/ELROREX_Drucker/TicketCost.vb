@@ -11,18 +11,16 @@ Public Class TicketCost
         Public Sub New(ByVal infoline As String, ByVal enterprise As Enterprise)
 
             ent = enterprise
-            Dim s As String
-            Dim a() As String
+            Dim fields() As String
 
-            s = infoline
             ' The line needs at least three fields, name;step;cost. Fewer fields throw
             ' IndexOutOfRangeException, and a non-numeric step or cost makes CInt or CDbl throw.
-            a = s.Split(";"c)
+            fields = infoline.Split(";"c)
             ' Assigning through the properties sets modified, so an entry parsed from a line also
             ' starts out as modified.
-            ticketname = a(0)
-            paymentstep = CInt(a(1))
-            cost = CDbl(a(2))
+            ticketname = fields(0)
+            paymentstep = CInt(fields(1))
+            cost = CDbl(fields(2))
         End Sub
         Public Sub New(ByVal ticketname As String, ByVal pmstep As Integer, ByVal enterprise As Enterprise)
 
