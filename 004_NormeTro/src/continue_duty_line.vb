@@ -19,8 +19,8 @@ Public Class continue_duty_line
         fill_hour_minite()
         ' Hour and minute both come from the same time one minute ahead, so 23:59 preselects
         ' 00:00.
-        select_hour.SelectedItem = führendenull((f1.time.AddMinutes(1).Hour))
-        select_minite.SelectedItem = führendenull((f1.time.AddMinutes(1).Minute))
+        select_hour.SelectedItem = führendenull(f1.time.AddMinutes(1).Hour)
+        select_minite.SelectedItem = führendenull(f1.time.AddMinutes(1).Minute)
         Dutydisplay1.refreshWithCirc(line, New Date(f1.time.Year, f1.time.Month, f1.time.Day, select_hour.SelectedItem, select_minite.SelectedItem, 0))
         Dutydisplay2.clear()
         Dutydisplay3.clear()
