@@ -140,11 +140,11 @@ Public Class Form1
 
     Private Sub server_loadLine(line As String, circ As String) Handles server.loadLine
         Dim circulation As SydeDor.ELROREX_Drucker.Circulation = enterprise.getCircByLineAndCirc(line, circ)
-        Dim ldl As continue_duty_line
-        ldl = New continue_duty_line(circulation, Me)
-        ldl.Dock = DockStyle.Fill
-        pan_main.Controls.Add(ldl)
-        ldl.BringToFront()
+        Dim cdl As continue_duty_line
+        cdl = New continue_duty_line(circulation, Me)
+        cdl.Dock = DockStyle.Fill
+        pan_main.Controls.Add(cdl)
+        cdl.BringToFront()
     End Sub
 
     Private Sub server_nextStation() Handles server.nextStation

@@ -54,20 +54,20 @@ Public Class Load_Duty_Line
     Private Sub cmd_load_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmd_load.Click
         ' Empty duty text means the line route was chosen, so the next screen gets lin.
         If cmb_dutyship.Text = "" Then
-            Dim con As New continue_duty_line(lin, f1)
-            con.Dock = DockStyle.Fill
-            f1.pan_main.Controls.Add(con)
-            con.BringToFront()
+            Dim cdl As New continue_duty_line(lin, f1)
+            cdl.Dock = DockStyle.Fill
+            f1.pan_main.Controls.Add(cdl)
+            cdl.BringToFront()
 
 
             ' Disposing after the next screen is added lets that screen take this one's place in
             ' pan_main.
             Dispose()
         Else
-            Dim c2 As New continue_duty_line(f1.enterprise.getDutyById(cmb_dutyship.SelectedItem), f1)
-            c2.Dock = DockStyle.Fill
-            f1.pan_main.Controls.Add(c2)
-            c2.BringToFront()
+            Dim cdl As New continue_duty_line(f1.enterprise.getDutyById(cmb_dutyship.SelectedItem), f1)
+            cdl.Dock = DockStyle.Fill
+            f1.pan_main.Controls.Add(cdl)
+            cdl.BringToFront()
 
 
             Dispose()

@@ -64,11 +64,11 @@ Public Class MainView
             ' "Service" display instead of stopping the timer.
             Try
                 Dim verspätung_ As TimeSpan = f1.time - gui_rbl.Stop_control4.station.departure
-                Dim verspätung As String = "+"
+                Dim vorzeichen As String = "+"
                 ' A non-negative difference means the clock is at or past departure and gets "-";
                 ' a negative one gets "+". The colour branches below rely on this: "-" blends
                 ' towards cl_late, "+" towards cl_earl.
-                If verspätung_ = verspätung_.Duration Then verspätung = "-"
+                If verspätung_ = verspätung_.Duration Then vorzeichen = "-"
                 verspätung_ = verspätung_.Duration
                 Dim ziffer0, ziffer1 As Integer
                 ' The seconds are shown in 5-second steps. The tens digit is kept and the ones
@@ -85,7 +85,7 @@ Public Class MainView
                 Dim verspätung_min_int_ As Integer = verspätung_.Minutes + verspätung_.Hours * 60 + verspätung_.Days * 60 * 24
 
                 ' Under 5 s from departure, the display shows "0:00" with no sign.
-                If verspätung_min_sec_ = "00" And verspätung_min_int_ = 0 Then verspätung = ""
+                If verspätung_min_sec_ = "00" And verspätung_min_int_ = 0 Then vorzeichen = ""
 
                 Dim clbest As System.Drawing.Color = My.Settings.cl_good
                 Dim clord As System.Drawing.Color = My.Settings.cl_late
@@ -99,19 +99,19 @@ Public Class MainView
                 If (clfaktor > 1) Then clfaktor = 1
                 If verspätung_.TotalSeconds < My.Settings.timediff_norm Then
                     clerg = clbest
-                ElseIf verspätung = "+" Then
+                ElseIf vorzeichen = "+" Then
                     Dim clr As Integer = clbest.R * (1 - clfaktor) + clumkehr.R * clfaktor
                     Dim clg As Integer = clbest.G * (1 - clfaktor) + clumkehr.G * clfaktor
                     Dim clb As Integer = clbest.B * (1 - clfaktor) + clumkehr.B * clfaktor
                     clerg = System.Drawing.Color.FromArgb(clr, clg, clb)
-                ElseIf verspätung = "-" Then
+                ElseIf vorzeichen = "-" Then
                     Dim clr As Integer = clbest.R * (1 - clfaktor) + clord.R * clfaktor
                     Dim clg As Integer = clbest.G * (1 - clfaktor) + clord.G * clfaktor
                     Dim clb As Integer = clbest.B * (1 - clfaktor) + clord.B * clfaktor
                     clerg = System.Drawing.Color.FromArgb(clr, clg, clb)
                 End If
 
-                gui_rbl.lbl_verspätung.Text = verspätung & verspätung_min_int_ & ":" & verspätung_min_sec_
+                gui_rbl.lbl_verspätung.Text = vorzeichen & verspätung_min_int_ & ":" & verspätung_min_sec_
                 gui_rbl.lbl_verspätung.BackColor = clerg
             Catch
                 gui_rbl.lbl_verspätung.Text = "Service"
