@@ -28,7 +28,7 @@ Public Class Haltestelle_bearbeiten
         Me.Text = "Neue Haltestelle hinzufügen"
     End Sub
 
-    Private Sub cmd_speichern_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_speichern.Click
+    Private Sub cmd_speichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_speichern.Click
         ' Nothing means the dialog was opened to add a new stop.
         If actual_station Is Nothing Then
             par.enterprise.stations.Add(New ELROREX_Drucker.Station(Me.txt_city.Text, Me.txt_station.Text, Me.cb_is_mainstation.Checked, CInt(Me.nud_paymentarea.Text), par.enterprise))

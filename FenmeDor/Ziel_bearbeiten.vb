@@ -57,7 +57,7 @@ Public Class Ziel_bearbeiten
     End Sub
 
 
-    Private Sub cmd_speichern_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_speichern.Click
+    Private Sub cmd_speichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_speichern.Click
         If actual_destination Is Nothing Then
             ' The code is added as entered, without checking it against codes already in the
             ' list.
